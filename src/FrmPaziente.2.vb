@@ -1,0 +1,4 @@
+Partial Public Class FrmPaziente
+    Inherits C1.Win.C1Ribbon.C1RibbonForm
+
+End Class

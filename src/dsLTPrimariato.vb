@@ -1,0 +1,6 @@
+Partial Class dsLTPrimariato
+	Partial Public Class LTPrimariatoDataTable
+
+   
+  End Class 
+End Class
