@@ -366,7 +366,7 @@ Partial Public Class FrmPaziente
                     ' Each entry is a query template. Every "?" is replaced by the record ID. The
                     ' first query that reports the ID as used stops the scan, and the deletion is
                     ' refused. With an empty list the record is deleted without any check.
-                    Dim aSQL As ArrayList = ModVarGlobali.dtComuni.aSQLPersonaleDelete
+                    Dim aSQL As ArrayList = ModVarGlobali.dtComuni.aSQLPazienteDelete
                     Do While i < aSQL.Count
                         Dim sSQL As String = aSQL(i)
                         sSQL = DirectCast(aSQL(i), String).Replace("?", iID)
@@ -391,7 +391,7 @@ Partial Public Class FrmPaziente
                                 Me.Close()
                             End If
                         Else
-                            MessageBox.Show("Personale con riferimento in altre tabelle. Cancellazione negata.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBox.Show("Paziente con riferimento in altre tabelle. Cancellazione negata.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)

@@ -48,8 +48,6 @@ Partial Class FrmSelezionaColonne
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Magenta
-        Me.ImageList1.Images.SetKeyName(0, "OK.bmp")
-        Me.ImageList1.Images.SetKeyName(1, "BuilderDialog_delete.bmp")
         '
         'btnAnnulla
         '

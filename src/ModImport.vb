@@ -57,7 +57,7 @@ Module ModImport
                 If Not dr Is Nothing Then
                     ' Nothing means the source row was skipped, as for a folder or request with no
                     ' CODCARTELL.
-                    iResult = ModSQL_DML.Table_Insert(dcSQL, da, dr)
+                    ModSQL_DML.Table_Insert(dcSQL, da, dr)
                 End If
                 ' Counts every source row, including ones skipped because no row was built.
                 iRecord = iRecord + 1
@@ -78,7 +78,7 @@ Module ModImport
                 dr = AggiornaCampi_Paziente_Cartella(dcSQL, dsPaziente_Cartella, drODBC)
                 'Salvataggio nel database
                 If Not dr Is Nothing Then
-                    iResult = ModSQL_DML.Table_Insert(dcSQL, da, dr)
+                    ModSQL_DML.Table_Insert(dcSQL, da, dr)
                 End If
                 iRecord = iRecord + 1
             Loop
@@ -98,7 +98,7 @@ Module ModImport
                 dr = AggiornaCampi_Paziente_Ricovero(dcSQL, dsPaziente_Ricovero, drODBC)
                 'Salvataggio nel database
                 If Not dr Is Nothing Then
-                    iResult = ModSQL_DML.Table_Insert(dcSQL, da, dr)
+                    ModSQL_DML.Table_Insert(dcSQL, da, dr)
                 End If
                 iRecord = iRecord + 1
             Loop
@@ -118,7 +118,7 @@ Module ModImport
                 dr = AggiornaCampi_Paziente_Richiesta(dcSQL, dsPaziente_Richiesta, drODBC)
                 'Salvataggio nel database
                 If Not dr Is Nothing Then
-                    iResult = ModSQL_DML.Table_Insert(dcSQL, da, dr)
+                    ModSQL_DML.Table_Insert(dcSQL, da, dr)
                 End If
                 iRecord = iRecord + 1
             Loop
@@ -229,7 +229,7 @@ Module ModImport
                                              ByVal drDBF As Microsoft.Data.Odbc.OdbcDataReader) As DataRowView
         '***********************************************************************************************************
         Dim dr As DataRowView
-        Dim IDPaziente As Integer
+        Dim IDPaziente As Object
         ' Folders without a CODCARTELL are skipped.
         If drDBF("CODCARTELL") Is DBNull.Value Then
             Return Nothing

@@ -10,6 +10,13 @@ Module ModVarGlobali
 
     Public Const sPreFixContatore_Cartella As String = "CARTELLA"
 
+    Public Const INSERIMENTO_PAZIENTE As Integer = Autorizzazione_Azione.Nuovo
+
+    ' Modalita' delle schede, come nelle altre form
+    Public Const jModalitaSchedaVisione As String = "Visione"
+    Public Const jModalitaSchedaNuovo As String = "Nuovo"
+    Public Const jModalitaSchedaModifica As String = "Modifica"
+
 
     '********************************************************************
     ' Variabili globali

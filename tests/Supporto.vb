@@ -1,0 +1,117 @@
+Imports System.IO
+Imports System.Reflection
+Imports Mono.Data.Sqlite
+
+''' <summary>
+''' Test support: a fresh archive for each test, made from the program's own schema files, in the
+''' folders the program's settings name (the test output folder is the working folder).
+''' </summary>
+Public Module Ambiente
+
+    Public Sub PreparaArchivio()
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Directory.CreateDirectory("data/Locale/Log")
+        CreaDB("data/Server", "DBArchCartelle")
+        CreaDB("data/Server", "DBConfig")
+        CreaDB("data/Locale/Database", "DBClient")
+    End Sub
+
+    Private Sub CreaDB(ByVal sCartella As String, ByVal sNome As String)
+        Directory.CreateDirectory(sCartella)
+        Dim sFile As String = Path.Combine(sCartella, sNome & ".mdb")
+        If File.Exists(sFile) Then File.Delete(sFile)
+        Using dc As New SqliteConnection("Data Source=" & sFile)
+            dc.Open()
+            Using cmd As SqliteCommand = dc.CreateCommand()
+                cmd.CommandText = File.ReadAllText(Path.Combine("Database", sNome & ".sql"))
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Runs SQL on the archive directly, to set up or check rows.</summary>
+    Public Function Esegui(ByVal sSQL As String, ByVal ParamArray aValori() As Object) As Object
+        Using dc As New SqliteConnection("Data Source=data/Server/DBArchCartelle.mdb")
+            dc.Open()
+            Using cmd As SqliteCommand = dc.CreateCommand()
+                cmd.CommandText = sSQL
+                For Each v As Object In aValori
+                    cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Adds a user to Personale with its password hashed as the program hashes it.</summary>
+    Public Function CreaUtente(ByVal sUsername As String, ByVal sPassword As String, ByVal iRuolo As Integer, ByVal iAutorizzazione As Integer) As Integer
+        Dim oHash As New HashHelper
+        Dim aSalt() As Byte = oHash.CreateSaltValue()
+        Dim sHash As String = Convert.ToBase64String(oHash.CreateDBPassword(sPassword, aSalt))
+        Esegui("INSERT INTO Personale (Account, Titolo, Nominativo, Area, Ruolo, Autorizzazione, Username, Password, Password_UC, PasswordDispositiva, PasswordDispositiva_UC, PasswordSalt) " &
+               "VALUES (0, 'Dott.', ?, 1, ?, ?, ?, ?, '2026-01-01 00:00:00', '', '2026-01-01 00:00:00', ?)",
+               "Utente " & sUsername, iRuolo, iAutorizzazione, sUsername, sHash, Convert.ToBase64String(aSalt))
+        Return CInt(Esegui("SELECT ID FROM Personale WHERE Username = ?", sUsername))
+    End Function
+
+    ''' <summary>Logs a user in as FrmLogin does, without its dialogs.</summary>
+    Public Sub Accedi(ByVal sUsername As String)
+        Dim oUser As New Users
+        oUser.dc = New OleDb.OleDbConnection(sConnectionStringDBServer)
+        My.User.CurrentPrincipal = oUser.GetLogin(sUsername)
+    End Sub
+
+    ''' <summary>Opens the main window, as a successful login does, for the user logged in.</summary>
+    Public Function ApriPrincipale() As MDIPrincipale
+        lDataTableComuniCaricati = False
+        Dim oFrm As New MDIPrincipale
+        oFrm.Show()
+        Return oFrm
+    End Function
+
+End Module
+
+''' <summary>
+''' Answers the modal windows a job opens. A WinForms timer looks for each modal form newly shown:
+''' a message box is recorded and answered with Risposta; any other form goes to the action the test
+''' gave for its type, or is closed.
+''' </summary>
+Public Class Finestre
+    Implements IDisposable
+
+    Public ReadOnly Messaggi As New List(Of String)
+    Public Risposta As DialogResult = DialogResult.Yes
+    Private ReadOnly oAzioni As New Dictionary(Of Type, Action(Of Form))
+    Private ReadOnly oVisti As New HashSet(Of Form)
+    Private WithEvents oTimer As New Timer With {.Interval = 50, .Enabled = True}
+
+    Public Sub Quando(Of T As Form)(ByVal azione As Action(Of T))
+        oAzioni(GetType(T)) = Sub(f) azione(DirectCast(f, T))
+    End Sub
+
+    Private Sub oTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles oTimer.Tick
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            If Not f.Modal OrElse Not f.Visible OrElse Not oVisti.Add(f) Then Continue For
+            Dim fTesto As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+            If fTesto IsNot Nothing Then
+                Messaggi.Add(CStr(fTesto.GetValue(f)))
+                Dim bSiNo As Boolean = f.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f).ToString().Contains("Yes")
+                Dim bSi As Boolean = (Risposta = DialogResult.Yes Or Risposta = DialogResult.OK)
+                f.DialogResult = If(bSiNo, If(bSi, DialogResult.Yes, DialogResult.No), If(bSi, DialogResult.OK, DialogResult.Cancel))
+            ElseIf oAzioni.ContainsKey(f.GetType()) Then
+                Dim oAzione As Action(Of Form) = oAzioni(f.GetType())
+                Dim oForm As Form = f
+                f.BeginInvoke(New MethodInvoker(Sub() oAzione(oForm)))
+            Else
+                Messaggi.Add("<" & f.GetType().Name & ">")
+                Dim oForm As Form = f
+                f.BeginInvoke(New MethodInvoker(Sub() oForm.Close()))
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oTimer.Dispose()
+    End Sub
+
+End Class
