@@ -10,6 +10,12 @@ Public Module Ambiente
 
     Public Sub PreparaArchivio()
         Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        ' Under Mono the runner's test domain does not read the test's .config, so the folders of
+        ' src/app.config are set as ModVarGlobali sets them from the settings.
+        sDriveServer = "." : sPathServer = "\data\Server" : sDriveLocale = "." : sPathLocale = "\data\Locale"
+        sConnectionStringDBServer = sDBProvider & sDriveServer & sPathServer & "\" & sDBName & ".mdb; " & sDBPassword
+        sConnectionStringDBClient = sDBProvider & sDriveLocale & sPathLocale & "\Database\DBClient.mdb; " & sDBPassword_Config
+        sConnectionStringDBConfig = sDBProvider & sDriveServer & sPathServer & "\DBConfig.mdb; " & sDBPassword_Config
         Directory.CreateDirectory("data/Locale/Log")
         CreaDB("data/Server", "DBArchCartelle")
         CreaDB("data/Server", "DBConfig")
@@ -43,6 +49,16 @@ Public Module Ambiente
         End Using
     End Function
 
+    ''' <summary>
+    ''' A connection to the archive, of the program's own OleDb type (the tests name it through the
+    ''' program's adapters, as System.Data has a type of the same name).
+    ''' </summary>
+    Public Function Connessione() As Object
+        Dim oDB As New DBDataSource
+        oDB.dcDBArchCartelle.ConnectionString = sConnectionStringDBServer
+        Return oDB.dcDBArchCartelle
+    End Function
+
     ''' <summary>Adds a user to Personale with its password hashed as the program hashes it.</summary>
     Public Function CreaUtente(ByVal sUsername As String, ByVal sPassword As String, ByVal iRuolo As Integer, ByVal iAutorizzazione As Integer) As Integer
         Dim oHash As New HashHelper
@@ -56,8 +72,7 @@ Public Module Ambiente
 
     ''' <summary>Logs a user in as FrmLogin does, without its dialogs.</summary>
     Public Sub Accedi(ByVal sUsername As String)
-        Dim oUser As New Users
-        oUser.dc = New OleDb.OleDbConnection(sConnectionStringDBServer)
+        Dim oUser As New Users With {.dc = Connessione()}
         My.User.CurrentPrincipal = oUser.GetLogin(sUsername)
     End Sub
 

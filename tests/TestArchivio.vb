@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 ''' <summary>
 ''' The archive through the Jet stand-in: the program's own data code on a database made from the
 ''' shipped schema.
@@ -7,12 +5,12 @@ Imports System.Data.OleDb
 Public Class TestArchivio
     Implements IDisposable
 
-    Private ReadOnly dc As OleDbConnection
+    Private ReadOnly dc As Object
     Private ReadOnly oFinestre As New Finestre
 
     Public Sub New()
         PreparaArchivio()
-        dc = New OleDbConnection(sConnectionStringDBServer)
+        dc = Connessione()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -86,7 +84,7 @@ Public Class TestArchivio
         oDB.daPaziente_Cartella.SelectCommand.Parameters(0).Value = 1
         oDB.daPaziente_Ricovero.SelectCommand.Parameters(0).Value = 1
         oDB.daPaziente_Richiesta.SelectCommand.Parameters(0).Value = 1
-        For Each da As OleDbDataAdapter In {oDB.daPaziente_Richiesta_Elenco, oDB.daPaziente_Richiesta_ElencoDaUltimare}
+        For Each da In {oDB.daPaziente_Richiesta_Elenco, oDB.daPaziente_Richiesta_ElencoDaUltimare}
             da.SelectCommand.Parameters(0).Value = #1/1/2026#
             da.SelectCommand.Parameters(1).Value = #12/31/2026#
         Next
