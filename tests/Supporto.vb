@@ -84,6 +84,11 @@ Public Module Ambiente
         Return oFrm
     End Function
 
+    ''' <summary>The user's double-click on a control (on a grid: on its current row).</summary>
+    Public Sub DoppioClic(ByVal oControl As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oControl, New Object() {EventArgs.Empty})
+    End Sub
+
 End Module
 
 ''' <summary>
@@ -106,21 +111,31 @@ Public Class Finestre
 
     Private Sub oTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles oTimer.Tick
         For Each f As Form In New ArrayList(Application.OpenForms)
-            If Not f.Modal OrElse Not f.Visible OrElse Not oVisti.Add(f) Then Continue For
             Dim fTesto As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+            ' A window is handled once it is shown, after its Load (Mono's Form.shown_raised).
+            Dim bMostrata As Boolean = fTesto IsNot Nothing OrElse CBool(GetType(Form).GetField("shown_raised", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+            If Not f.Modal OrElse Not f.Visible OrElse Not bMostrata OrElse Not oVisti.Add(f) Then Continue For
             If fTesto IsNot Nothing Then
                 Messaggi.Add(CStr(fTesto.GetValue(f)))
                 Dim bSiNo As Boolean = f.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f).ToString().Contains("Yes")
                 Dim bSi As Boolean = (Risposta = DialogResult.Yes Or Risposta = DialogResult.OK)
                 f.DialogResult = If(bSiNo, If(bSi, DialogResult.Yes, DialogResult.No), If(bSi, DialogResult.OK, DialogResult.Cancel))
-            ElseIf oAzioni.ContainsKey(f.GetType()) Then
-                Dim oAzione As Action(Of Form) = oAzioni(f.GetType())
-                Dim oForm As Form = f
-                f.BeginInvoke(New MethodInvoker(Sub() oAzione(oForm)))
             Else
-                Messaggi.Add("<" & f.GetType().Name & ">")
                 Dim oForm As Form = f
-                f.BeginInvoke(New MethodInvoker(Sub() oForm.Close()))
+                Dim oAzione As Action(Of Form) = Nothing
+                If Not oAzioni.TryGetValue(f.GetType(), oAzione) Then
+                    Messaggi.Add("<" & f.GetType().Name & ">")
+                    oAzione = Sub(x) x.Close()
+                End If
+                ' An action that fails is recorded and its window closed, so the test goes on to fail.
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        oAzione(oForm)
+                                                    Catch ex As Exception
+                                                        Messaggi.Add(ex.ToString())
+                                                        oForm.Close()
+                                                    End Try
+                                                End Sub))
             End If
         Next
     End Sub

@@ -77,12 +77,6 @@ Namespace Global.C1.Win.C1TrueDBGrid
         Public Sub Add(ByVal oItem As ValueItem)
             List.Add(oItem)
         End Sub
-
-        Default Public ReadOnly Property Item(ByVal i As Integer) As ValueItem
-            Get
-                Return CType(List(i), ValueItem)
-            End Get
-        End Property
     End Class
 
     Public Class ValueItems
@@ -93,7 +87,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
         Friend Function Display(ByVal oValue As Object) As String
             If oValue Is DBNull.Value Then Return ""
             For Each oItem As ValueItem In Values
-                If CStr(oItem.Value) = CStr(oValue) Then Return CStr(oItem.DisplayValue)
+                If Convert.ToString(oItem.Value) = Convert.ToString(oValue) Then Return Convert.ToString(oItem.DisplayValue)
             Next
             Return CStr(oValue)
         End Function
@@ -101,7 +95,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
         ''' <summary>The stored value for a shown text (the text itself when no item has it).</summary>
         Friend Function Lookup(ByVal sText As String) As Object
             For Each oItem As ValueItem In Values
-                If CStr(oItem.DisplayValue) = sText Then Return oItem.Value
+                If Convert.ToString(oItem.DisplayValue) = sText Then Return oItem.Value
             Next
             Return sText
         End Function
@@ -186,10 +180,6 @@ Namespace Global.C1.Win.C1TrueDBGrid
         Friend Sub Add(ByVal oColumn As C1DataColumn)
             List.Add(oColumn)
         End Sub
-
-        Friend Function IndexOf(ByVal oColumn As C1DataColumn) As Integer
-            Return List.IndexOf(oColumn)
-        End Function
     End Class
 
     ''' <summary>Row positions (in the bound list) the program or the user has selected.</summary>
@@ -350,6 +340,8 @@ Namespace Global.C1.Win.C1TrueDBGrid
         Private sDataMember As String = ""
         Private oList As IBindingList
         Private sLayout As String = ""
+        ' The list view the column types were taken from (a BindingSource gets its view late).
+        Private oTypedView As DataView
         Private ReadOnly aFilterBoxes As New List(Of TextBox)
         ' iRow is the current row (the add-new row is ListCount); iInternal > 0 while this class moves
         ' the DataGridView itself, so those moves are not taken as the user's.
@@ -362,7 +354,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
         Private iReportedRow As Integer = -1
         Private aReportedRows As New List(Of Integer)
         Private sCaption As String = ""
-        Private bFilterBar, bAllowAddNew, bAlternatingRows, bExtendRightColumn As Boolean
+        Private bFilterBar, bAllowAddNew As Boolean
         Private eMultiSelect As MultiSelectEnum = MultiSelectEnum.Extended
 
         Public Sub New()
@@ -375,6 +367,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
             SelectionMode = DataGridViewSelectionMode.FullRowSelect
             ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
             RowHeadersWidth = 24
+            AlternatingRowsDefaultCellStyle.BackColor = Color.FromArgb(236, 242, 250)
             SyncHeader()
         End Sub
 
@@ -383,6 +376,9 @@ Namespace Global.C1.Win.C1TrueDBGrid
         Public ReadOnly Property PreviewInfo As New PreviewInfo
         Public ReadOnly Property PrintInfo As PrintInfo
         Public Property AllowFilter As Boolean = True
+        Public Property AlternatingRows As Boolean
+        ''' <summary>The last visible column fills the grid's width (taken when the layout is applied).</summary>
+        Public Property ExtendRightColumn As Boolean
         Public Property GroupByCaption As String = ""
         Public Property LinesPerRow As Integer = 1
         Public Property VisualStyle As VisualStyle
@@ -435,26 +431,6 @@ Namespace Global.C1.Win.C1TrueDBGrid
             End Get
             Set(ByVal value As Boolean)
                 [ReadOnly] = Not value
-            End Set
-        End Property
-
-        Public Property AlternatingRows As Boolean
-            Get
-                Return bAlternatingRows
-            End Get
-            Set(ByVal value As Boolean)
-                bAlternatingRows = value
-                AlternatingRowsDefaultCellStyle.BackColor = If(value, Color.FromArgb(236, 242, 250), Color.Empty)
-            End Set
-        End Property
-
-        Public Property ExtendRightColumn As Boolean
-            Get
-                Return bExtendRightColumn
-            End Get
-            Set(ByVal value As Boolean)
-                bExtendRightColumn = value
-                SyncColumns()
             End Set
         End Property
 
@@ -595,16 +571,8 @@ Namespace Global.C1.Win.C1TrueDBGrid
             bDirty = False
             oList = Nothing
             If oDataSource IsNot Nothing Then oList = TryCast(ListBindingHelper.GetList(oDataSource, sDataMember), IBindingList)
-            If View Is Nothing Then oList = Nothing
+            If Not (TypeOf oList Is BindingSource OrElse TypeOf oList Is DataView) Then oList = Nothing
             If oList IsNot Nothing Then AddHandler oList.ListChanged, AddressOf List_ListChanged
-            If sLayout = "" Then
-                oColumns.Clear()
-                If View IsNot Nothing Then
-                    For Each oTableColumn As DataColumn In View.Table.Columns
-                        oColumns.Add(New C1DataColumn(Me) With {.Caption = oTableColumn.ColumnName, .DataField = oTableColumn.ColumnName})
-                    Next
-                End If
-            End If
             oSelectedRows.Clear()
             iRow = If(RowTotal > 0, 0, -1)
             SyncColumns()
@@ -626,8 +594,19 @@ Namespace Global.C1.Win.C1TrueDBGrid
             SyncColumns()
         End Sub
 
-        ''' <summary>Builds the DataGridView columns and the filter bar boxes from the grid's columns.</summary>
+        ''' <summary>
+        ''' Builds the DataGridView columns and the filter bar boxes from the grid's columns (without a
+        ''' layout, one column for each field of the list).
+        ''' </summary>
         Private Sub SyncColumns()
+            If sLayout = "" Then
+                oColumns.Clear()
+                If View IsNot Nothing Then
+                    For Each oTableColumn As DataColumn In View.Table.Columns
+                        oColumns.Add(New C1DataColumn(Me) With {.Caption = oTableColumn.ColumnName, .DataField = oTableColumn.ColumnName})
+                    Next
+                End If
+            End If
             iInternal += 1
             Try
                 MyBase.Rows.Clear()
@@ -638,6 +617,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
                 Next
                 aFilterBoxes.Clear()
                 Dim oLast As DataGridViewColumn = Nothing
+                oTypedView = View
                 For Each oColumn As C1DataColumn In oColumns
                     Dim oType As Type = Nothing
                     If View IsNot Nothing AndAlso View.Table.Columns.Contains(oColumn.DataField) Then oType = View.Table.Columns(oColumn.DataField).DataType
@@ -663,7 +643,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
                         Controls.Add(oBox)
                     End If
                 Next
-                If bExtendRightColumn AndAlso oLast IsNot Nothing Then oLast.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                If ExtendRightColumn AndAlso oLast IsNot Nothing Then oLast.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             Finally
                 iInternal -= 1
             End Try
@@ -677,18 +657,20 @@ Namespace Global.C1.Win.C1TrueDBGrid
             Try
                 Dim iTotal As Integer = If(MyBase.Columns.Count = 0, 0, RowTotal)
                 If iTotal = 0 Then MyBase.Rows.Clear() Else RowCount = iTotal
+                If iRow >= iTotal Then iRow = iTotal - 1
                 Dim iColumn As Integer = CurrentCellAddress.X
                 If iColumn < 0 OrElse Not MyBase.Columns(iColumn).Visible Then
                     Dim oFirst As DataGridViewColumn = MyBase.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
                     iColumn = If(oFirst Is Nothing, -1, oFirst.Index)
                 End If
-                If iRow >= 0 AndAlso iRow < iTotal AndAlso iColumn >= 0 Then
+                If iRow >= 0 AndAlso iColumn >= 0 Then
                     CurrentCell = MyBase.Rows(iRow).Cells(iColumn)
-                ElseIf iRow < 0 OrElse iRow >= iTotal Then
+                ElseIf iRow < 0 Then
                     CurrentCell = Nothing
                 End If
                 iReportedRow = iRow
                 ShowSelection()
+                PerformLayout()
                 Invalidate()
             Finally
                 iInternal -= 1
@@ -731,13 +713,14 @@ Namespace Global.C1.Win.C1TrueDBGrid
                     End If
                 Case ListChangedType.ItemDeleted
                     If e.NewIndex < iRow Then iRow -= 1
+                    oSelectedRows.Clear()
             End Select
             ' A reload (the table cleared) takes away the row being edited.
             If drvPending IsNot Nothing AndAlso oList.IndexOf(drvPending) < 0 Then
                 drvPending = Nothing
                 bDirty = False
             End If
-            SyncView()
+            If View IsNot oTypedView Then SyncColumns() Else SyncView()
         End Sub
 
         ''' <summary>Drops the row being edited and clears the bound table.</summary>
@@ -891,20 +874,20 @@ Namespace Global.C1.Win.C1TrueDBGrid
                 If oColumn.ValueItems.Translate Then oValue = oColumn.ValueItems.Lookup(CStr(oValue))
             End If
             Dim oType As Type = View.Table.Columns(oColumn.DataField).DataType
-            Try
-                oValue = If(oValue Is Nothing OrElse CStr(oValue) = "" AndAlso oType IsNot GetType(String), DBNull.Value, Convert.ChangeType(oValue, oType, CultureInfo.CurrentCulture))
-            Catch ex As FormatException
-                Return
-            Catch ex As InvalidCastException
-                Return
-            End Try
-            If oValue.Equals(Me(e.RowIndex, oColumn.DataField)) Then Return
             If drvPending Is Nothing Then
                 drvPending = CType(oList(e.RowIndex), DataRowView)
                 drvPending.BeginEdit()
             End If
-            Me(e.RowIndex, oColumn.DataField) = oValue
-            bDirty = True
+            ' A text the column cannot hold (not a date, too long...) is not taken: the cell shows the
+            ' stored value again.
+            Try
+                oValue = If(oValue Is Nothing OrElse CStr(oValue) = "" AndAlso oType IsNot GetType(String), DBNull.Value, Convert.ChangeType(oValue, oType, CultureInfo.CurrentCulture))
+                If oValue.Equals(Me(e.RowIndex, oColumn.DataField)) Then Return
+                Me(e.RowIndex, oColumn.DataField) = oValue
+                bDirty = True
+            Catch ex As Exception
+                InvalidateRow(e.RowIndex)
+            End Try
         End Sub
 
         Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
@@ -917,12 +900,18 @@ Namespace Global.C1.Win.C1TrueDBGrid
             If e.Button <> MouseButtons.Right Then MyBase.OnMouseDown(e)
         End Sub
 
-        ' Creating the window and joining a form move the DataGridView's current cell by itself.
+        ' Creating the window, joining a form and being disposed move the DataGridView's current cell
+        ' by itself.
         Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
             iInternal += 1
             MyBase.OnHandleCreated(e)
             iInternal -= 1
             SyncView()
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            iInternal += 1
+            MyBase.Dispose(disposing)
         End Sub
 
         Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
@@ -953,7 +942,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
             Dim y As Integer = BandHeight * If(sCaption = "", 1, 2)
             For Each oBox As TextBox In aFilterBoxes
                 Dim oColumn As C1DataColumn = CType(oBox.Tag, C1DataColumn)
-                Dim r As Rectangle = If(oColumn.Visible, GetColumnDisplayRectangle(oColumns.IndexOf(oColumn), False), Rectangle.Empty)
+                Dim r As Rectangle = If(oColumn.Visible, GetColumnDisplayRectangle(oColumn.GridColumn.Index, False), Rectangle.Empty)
                 oBox.Visible = r.Width > 0
                 oBox.SetBounds(r.X, y, r.Width, BandHeight)
             Next
@@ -1019,7 +1008,7 @@ Namespace Global.C1.Win.C1TrueDBGrid
             End If
             oEditor.Items.Clear()
             For Each oItem As ValueItem In CType(OwningColumn.Tag, C1DataColumn).ValueItems.Values
-                oEditor.Items.Add(CStr(oItem.DisplayValue))
+                oEditor.Items.Add(Convert.ToString(oItem.DisplayValue))
             Next
             oEditor.SelectedIndex = oEditor.Items.IndexOf(CStr(initialFormattedValue))
             oEditor.EditingControlValueChanged = False

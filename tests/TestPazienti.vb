@@ -1,0 +1,141 @@
+''' <summary>
+''' Patients: the list (FrmPaziente_Elenco) and the record (FrmPaziente), driven through their own
+''' ribbon buttons as the user drives them, from the main window's start.
+''' </summary>
+Public Class TestPazienti
+    Implements IDisposable
+
+    Private ReadOnly oFinestre As New Finestre
+    Private ReadOnly oPrincipale As MDIPrincipale
+    Private ReadOnly iIDUtente As Integer
+
+    Public Sub New()
+        PreparaArchivio()
+        iIDUtente = CreaUtente("rossi", "segreta", 1, 15)
+        Accedi("rossi")
+        oPrincipale = ApriPrincipale()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oFinestre.Dispose()
+        oPrincipale.Close()
+    End Sub
+
+    Private Function NuovoPaziente(ByVal sCognome As String, ByVal sNome As String) As Integer
+        Esegui("INSERT INTO Paziente (Cognome, Nome, DataNascita, Sesso, Lock_IDUsers) VALUES (?, ?, '1960-05-04 00:00:00', 'M', 0)", sCognome, sNome)
+        Return CInt(Esegui("SELECT MAX(ID) FROM Paziente"))
+    End Function
+
+    Private Function ApriElenco() As FrmPaziente_Elenco
+        Dim oElenco As New FrmPaziente_Elenco
+        oElenco.Show()
+        Return oElenco
+    End Function
+
+    <Fact>
+    Public Sub NuovoPazienteRegistratoCompareNellElenco()
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             f.editCognome.Text = "Verdi"
+                                             f.editNome.Text = "Anna"
+                                             f.deditDataNascita.Value = #5/4/1960#
+                                             f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        oElenco.RibbonButton_HomeAzione_Nuovo.PerformClick()
+
+        Dim iID As Integer = CInt(Esegui("SELECT ID FROM Paziente WHERE Cognome = 'Verdi' AND Nome = 'Anna'"))
+        Assert.Equal(1, oElenco.dgr.Splits(0).Rows.Count)
+        Assert.Equal(iID, oElenco.dgr(0, "ID"))
+        Assert.Equal(0L, Esegui("SELECT Lock_IDUsers FROM Paziente"))
+        Assert.Empty(oFinestre.Messaggi)
+        oElenco.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PazienteSenzaNomeEDataRifiutato()
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             f.editCognome.Text = "Verdi"
+                                             f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                             oFinestre.Risposta = DialogResult.No
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        oElenco.RibbonButton_HomeAzione_Nuovo.PerformClick()
+
+        Assert.Equal(0L, Esegui("SELECT COUNT(*) FROM Paziente"))
+        Assert.Equal("Errori riscontrati nella scheda:" & vbCrLf & vbCrLf & "- Il Nome è un campo necessario;" & vbCrLf &
+                     "- La data di nascita è un campo necessario;" & vbCrLf, oFinestre.Messaggi(0))
+        Assert.Equal("Scheda non registrata. Registro i dati modificati?", oFinestre.Messaggi(1))
+        oElenco.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ModificaBloccaLaSchedaERegistra()
+        Dim iID As Integer = NuovoPaziente("Verdi", "Anna")
+        Dim iIDAltro As Integer = CreaUtente("bianchi", "altra", 1, 15)
+        Esegui("UPDATE Paziente SET Lock_IDUsers = ? WHERE ID = ?", iIDAltro, iID)
+        Dim lBloccata As Object = Nothing
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             f.RibbonButton_HomeAzione_Modifica.PerformClick()
+                                             Esegui("UPDATE Paziente SET Lock_IDUsers = 0 WHERE ID = ?", iID)
+                                             f.RibbonButton_HomeAzione_Modifica.PerformClick()
+                                             lBloccata = Esegui("SELECT Lock_IDUsers FROM Paziente WHERE ID = ?", iID)
+                                             f.editNome.Text = "Maria"
+                                             f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        DoppioClic(oElenco.dgr)
+
+        Assert.Equal("La scheda è bloccata da Utente bianchi", oFinestre.Messaggi(0))
+        Assert.Equal(CLng(iIDUtente), lBloccata)
+        Assert.Equal("Maria", Esegui("SELECT Nome FROM Paziente WHERE ID = ?", iID))
+        Assert.Equal(0L, Esegui("SELECT Lock_IDUsers FROM Paziente WHERE ID = ?", iID))
+        oElenco.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CancellaRifiutataSeIlPazienteHaCartelle()
+        Dim iIDConCartella As Integer = NuovoPaziente("Bianchi", "Luca")
+        Esegui("INSERT INTO Paziente_Cartella (IDPaziente, Cartella_Numero) VALUES (?, '0000000001')", iIDConCartella)
+        Dim iIDSenza As Integer = NuovoPaziente("Verdi", "Anna")
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             f.RibbonButton_HomeAzione_Cancella.PerformClick()
+                                             f.RibbonButton_HomeSpostamento_Fine.PerformClick()
+                                             f.RibbonButton_HomeAzione_Cancella.PerformClick()
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        DoppioClic(oElenco.dgr)
+
+        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente WHERE ID = ?", iIDConCartella))
+        Assert.Equal(0L, Esegui("SELECT COUNT(*) FROM Paziente WHERE ID = ?", iIDSenza))
+        Assert.Equal({"Sei sicuro di voler Cancellare la scheda?", "Paziente con riferimento in altre tabelle. Cancellazione negata.",
+                      "Sei sicuro di voler Cancellare la scheda?"}, oFinestre.Messaggi)
+        oElenco.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SpostamentoTraLeSchede()
+        NuovoPaziente("Bianchi", "Luca")
+        NuovoPaziente("Rossi", "Mario")
+        NuovoPaziente("Verdi", "Anna")
+        Dim aVisti As New List(Of String)
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             Dim oGuarda = Sub() aVisti.Add(f.editCognome.Text & " " & f.RibbonEditBox_HomeSpostamento_Posizione.Text)
+                                             oGuarda()
+                                             f.RibbonButton_HomeSpostamento_Avanti.PerformClick() : oGuarda()
+                                             f.RibbonButton_HomeSpostamento_Fine.PerformClick() : oGuarda()
+                                             f.RibbonButton_HomeSpostamento_Indietro.PerformClick() : oGuarda()
+                                             f.RibbonButton_HomeSpostamento_Inizio.PerformClick() : oGuarda()
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        DoppioClic(oElenco.dgr)
+
+        Assert.Equal({"Bianchi 1 di 3", "Rossi 2 di 3", "Verdi 3 di 3", "Rossi 2 di 3", "Bianchi 1 di 3"}, aVisti)
+        oElenco.Close()
+    End Sub
+
+End Class
