@@ -128,20 +128,26 @@ Public Class Finestre
                     oAzione = Sub(x) x.Close()
                 End If
                 ' An action that fails is recorded and its window closed, so the test goes on to fail.
-                f.BeginInvoke(New MethodInvoker(Sub()
-                                                    Try
-                                                        oAzione(oForm)
-                                                    Catch ex As Exception
-                                                        Messaggi.Add(ex.ToString())
-                                                        oForm.Close()
-                                                    End Try
-                                                End Sub))
+                ' Without the flow of the timer's context, what the action sets (the user's principal)
+                ' stays set, as after a real click.
+                Using Threading.ExecutionContext.SuppressFlow()
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Try
+                                                            oAzione(oForm)
+                                                        Catch ex As Exception
+                                                            Messaggi.Add(ex.ToString())
+                                                            oForm.Close()
+                                                        End Try
+                                                    End Sub))
+                End Using
             End If
         Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         oTimer.Dispose()
+        ' Takes up what a job leaves queued, such as the quit message of Application.Exit.
+        Application.DoEvents()
     End Sub
 
 End Class
