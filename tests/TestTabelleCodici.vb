@@ -1,0 +1,52 @@
+''' <summary>
+''' The code tables (Riferimenti › Lookup table › Primariati), opened from the main window.
+''' </summary>
+Public Class TestTabelleCodici
+    Implements IDisposable
+
+    Private ReadOnly oFinestre As New Finestre
+    Private ReadOnly oPrincipale As MDIPrincipale
+
+    Public Sub New()
+        PreparaArchivio()
+        CreaUtente("rossi", "segreta", 1, 15)
+        Accedi("rossi")
+        oPrincipale = ApriPrincipale()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oFinestre.Dispose()
+        oPrincipale.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AggiungeModificaECancellaCodici()
+        Dim iRighe As Integer
+        oFinestre.Quando(Of FrmLookUpTable)(Sub(f)
+                                                For Each s As String In {"DER", "CHI"}
+                                                    f.RibbonButton_HomeAzione_Nuovo.PerformClick()
+                                                    f.editCodice.Text = s
+                                                    f.editDescrizione.Text = "Reparto " & s
+                                                    f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                                Next
+                                                f.RibbonButton_HomeAzione_Modifica.PerformClick()
+                                                f.editDescrizione.Text = "Chirurgia"
+                                                f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                                Esegui("INSERT INTO Paziente_Ricovero (IDPrimariato, IDRegime) SELECT ID, 1 FROM LTPrimariato WHERE Codice = 'CHI'")
+                                                f.RibbonButton_HomeAzione_Cancella.PerformClick()
+                                                f.RibbonButton_HomeSpostamento_Fine.PerformClick()
+                                                f.RibbonButton_HomeAzione_Cancella.PerformClick()
+                                                iRighe = f.dgr.Splits(0).Rows.Count
+                                                f.Close()
+                                            End Sub)
+        oPrincipale.RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Primariati.PerformClick()
+
+        Assert.Equal({"Sei sicuro di voler Cancellare la Scheda?", "Codice usato da altre tabelle. Cancellazione negata.",
+                      "Sei sicuro di voler Cancellare la Scheda?"}, oFinestre.Messaggi)
+        Assert.Equal(1, iRighe)
+        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM LTPrimariato"))
+        Assert.Equal("Chirurgia", Esegui("SELECT Descrizione FROM LTPrimariato WHERE Codice = 'CHI'"))
+        Assert.Equal("Chirurgia", dtComuni.dtLTPrimariato.Rows(0)("Descrizione"))
+    End Sub
+
+End Class
