@@ -84,6 +84,28 @@ Public Module Ambiente
         Return oFrm
     End Function
 
+    ''' <summary>The user's click on a grid cell (in the current column by default); a changed row is committed.</summary>
+    Public Sub Clic(ByVal g As DataGridView, ByVal iRiga As Integer, Optional ByVal sColonna As String = Nothing)
+        Dim iColonna As Integer = If(sColonna Is Nothing, g.CurrentCell.ColumnIndex, g.Columns(sColonna).Index)
+        g.CurrentCell = g.Rows(iRiga).Cells(iColonna)
+    End Sub
+
+    ''' <summary>The user types into a grid cell; on a coded column the user picks the description.</summary>
+    Public Sub Scrivi(ByVal g As DataGridView, ByVal iRiga As Integer, ByVal sColonna As String, ByVal sTesto As String)
+        Clic(g, iRiga, sColonna)
+        g.BeginEdit(True)
+        Dim cb As ComboBox = TryCast(g.EditingControl, ComboBox)
+        If cb IsNot Nothing Then cb.SelectedIndex = cb.FindStringExact(sTesto) Else g.EditingControl.Text = sTesto
+        g.EndEdit()
+    End Sub
+
+    ''' <summary>The user types into the filter bar box under a grid column.</summary>
+    Public Sub Filtra(ByVal g As DataGridView, ByVal sCaption As String, ByVal sTesto As String)
+        For Each c As Control In g.Controls
+            If TypeOf c Is TextBox AndAlso c.Tag IsNot Nothing AndAlso CStr(c.Tag.Caption) = sCaption Then c.Text = sTesto
+        Next
+    End Sub
+
     ''' <summary>The user's double-click on a control (on a grid: on its current row).</summary>
     Public Sub DoppioClic(ByVal oControl As Control)
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oControl, New Object() {EventArgs.Empty})

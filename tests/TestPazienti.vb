@@ -138,4 +138,70 @@ Public Class TestPazienti
         oElenco.Close()
     End Sub
 
+    <Fact>
+    Public Sub FiltroDellElencoEApertura()
+        NuovoPaziente("Rossi", "Mario")
+        NuovoPaziente("Rossetti", "Lia")
+        NuovoPaziente("Bianchi", "Luca")
+        Esegui("UPDATE Paziente SET DataNascita = '1955-01-01 00:00:00' WHERE Cognome = 'Rossetti'")
+        Dim sAperto As String = Nothing
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             sAperto = f.editCognome.Text
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        Filtra(oElenco.dgr, "Cognome", "ros")
+        Assert.Equal("Totale Pazienti 2", oElenco.dgr.Caption)
+        Filtra(oElenco.dgr, "Nato/a il", ">=" & #1/1/1960#.ToShortDateString())
+        Assert.Equal("Totale Pazienti 1", oElenco.dgr.Caption)
+
+        DoppioClic(oElenco.dgr)
+        Assert.Equal("Rossi", sAperto)
+        oElenco.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CartellaRicoveroERichiestaNellaScheda()
+        Esegui("INSERT INTO LTPrimariato (Codice, Descrizione) VALUES ('DER', 'Dermatologia')")
+        Esegui("INSERT INTO LTRegime (Codice, Descrizione) VALUES ('DH', 'Day hospital')")
+        Esegui("INSERT INTO LTTipoRichiesta (Codice, Descrizione) VALUES ('CC', 'Copia cartella')")
+        Dim iID As Integer = NuovoPaziente("Verdi", "Anna")
+        Dim sPrimariato As String = Nothing
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             Dim gC As DataGridView = f.dgrCartelle, gV As DataGridView = f.dgrRicoveri, gR As DataGridView = f.dgrRichieste
+                                             f.RibbonButton_HomeAzione_Modifica.PerformClick()
+                                             Scrivi(gC, 0, "Note", "Armadio 1")
+                                             Clic(gC, gC.RowCount - 1)
+                                             Clic(gC, 0)
+                                             Scrivi(gV, 0, "Primariato", "Dermatologia")
+                                             Scrivi(gV, 0, "Regime", "Day hospital")
+                                             Scrivi(gV, 0, "Accettazione", #1/10/2026#.ToShortDateString())
+                                             Clic(gV, gV.RowCount - 1)
+                                             Scrivi(gV, 0, "Primariato", "Dermatologia")
+                                             Scrivi(gV, 0, "Regime", "Day hospital")
+                                             Scrivi(gV, 0, "Accettazione", #1/10/2026#.ToShortDateString())
+                                             Scrivi(gV, 0, "Dimissione", #1/20/2026#.ToShortDateString())
+                                             Clic(gV, gV.RowCount - 1)
+                                             Clic(gV, 0)
+                                             sPrimariato = gV.Rows(0).Cells("Primariato").FormattedValue
+                                             Scrivi(gR, 0, "Tipo richiesta", "Copia cartella")
+                                             Scrivi(gR, 0, "Richiedente", "Avv. Neri")
+                                             Clic(gR, gR.RowCount - 1)
+                                             f.RibbonButton_HomeAzione_Annulla.PerformClick()
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        DoppioClic(oElenco.dgr)
+
+        Assert.StartsWith("Scheda non valida." & vbCrLf & "La data di dimissione non può essere vuota.", oFinestre.Messaggi(0))
+        Assert.Equal(1, oFinestre.Messaggi.Count)
+        Assert.Equal("0000000001", Esegui("SELECT Cartella_Numero FROM Paziente_Cartella WHERE IDPaziente = ? AND Note = 'Armadio 1'", iID))
+        Dim iCartella As Object = Esegui("SELECT ID FROM Paziente_Cartella")
+        Dim iRicovero As Object = Esegui("SELECT ID FROM Paziente_Ricovero WHERE IDCartella = ? AND IDPrimariato = 1 AND IDRegime = 1 AND DataDimissione LIKE '2026-01-20%'", iCartella)
+        Assert.NotNull(iRicovero)
+        Assert.Equal("Dermatologia", sPrimariato)
+        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente_Richiesta WHERE IDRicovero = ? AND IDTipoRichiesta = 1 AND Richiedente = 'Avv. Neri' AND NumeroCopie = 1", iRicovero))
+        oElenco.Close()
+    End Sub
+
 End Class
