@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Linq
 Imports System.Reflection
 Imports Mono.Data.Sqlite
 
@@ -123,12 +124,25 @@ Public Class Finestre
 
     Public ReadOnly Messaggi As New List(Of String)
     Public Risposta As DialogResult = DialogResult.Yes
-    Private ReadOnly oAzioni As New Dictionary(Of Type, Action(Of Form))
+    Private ReadOnly oAzioni As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly oVisti As New HashSet(Of Form)
     Private WithEvents oTimer As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub Quando(Of T As Form)(ByVal azione As Action(Of T))
-        oAzioni(GetType(T)) = Sub(f) azione(DirectCast(f, T))
+        oAzioni(GetType(T).Name) = Sub(f) azione(DirectCast(f, T))
+    End Sub
+
+    ''' <summary>The user picks a file in the open-file dialog (Mono's dialog form): types its name, then Open.</summary>
+    Public Sub ScegliFile(ByVal sFile As String)
+        oAzioni("DialogForm") = Sub(f)
+                                    Dim oControlli As New List(Of Control) From {f}
+                                    For i As Integer = 0 To Integer.MaxValue
+                                        If i >= oControlli.Count Then Exit For
+                                        oControlli.AddRange(oControlli(i).Controls.Cast(Of Control))
+                                    Next
+                                    oControlli.First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
+                                    CType(oControlli.First(Function(c) TypeOf c Is Button AndAlso c.Text.Replace("&", "") = "Open"), Button).PerformClick()
+                                End Sub
     End Sub
 
     Private Sub oTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles oTimer.Tick
@@ -145,7 +159,7 @@ Public Class Finestre
             Else
                 Dim oForm As Form = f
                 Dim oAzione As Action(Of Form) = Nothing
-                If Not oAzioni.TryGetValue(f.GetType(), oAzione) Then
+                If Not oAzioni.TryGetValue(f.GetType().Name, oAzione) Then
                     Messaggi.Add("<" & f.GetType().Name & ">")
                     oAzione = Sub(x) x.Close()
                 End If
