@@ -1,3 +1,5 @@
+Imports System.Linq
+
 ''' <summary>
 ''' Login through FrmLogin's own OK button, and the main window's rights for the user logged in.
 ''' </summary>
@@ -49,6 +51,37 @@ Public Class TestAccesso
         oPrincipale = ApriPrincipale()
         Assert.False(oPrincipale.RibbonGroup_StrumentiDatabase.Visible)
         oPrincipale.Close()
+    End Sub
+
+    <Fact>
+    Public Sub OgniPulsanteApreLaSuaFinestra()
+        Accedi(sUserNameAdmin)
+        Dim oPrincipale As MDIPrincipale = ApriPrincipale()
+        Dim aAperte As New List(Of String)
+        oFinestre.Risposta = DialogResult.No
+        Dim Annota = Sub(f As Form, s As String)
+                         aAperte.Add(s)
+                         f.Close()
+                     End Sub
+        oFinestre.Quando(Of FrmPaziente_Elenco)(Sub(f) Annota(f, f.dgr.Caption))
+        oFinestre.Quando(Of FrmRichiesta_Elenco)(Sub(f) Annota(f, f.dgr.Caption))
+        oFinestre.Quando(Of FrmPersonale_Elenco)(Sub(f) Annota(f, f.dgr.Caption))
+        oFinestre.Quando(Of FrmLookUpTable)(Sub(f) Annota(f, f.Text))
+        oFinestre.Quando(Of FrmPassword_Change)(Sub(f) Annota(f, f.sTipoPassword))
+        oFinestre.Quando(Of FrmLogin2)(Sub(f) Annota(f, f.Text))
+        With oPrincipale
+            For Each b As C1.Win.C1Ribbon.RibbonButton In { .RibbonButton_Archivio_Pazienti, .RibbonButton_Archivio_Richieste, .RibbonButton_ArchivioAltro_Riferimenti_Personale,
+                    .RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Primariati, .RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Regimi,
+                    .RibbonButton_ArchivioAltro_Riferimenti_LookupTable_TipoRichieste, .RibbonButton_StrumentiPassword_Cambia_PasswordUtente,
+                    .RibbonButton_StrumentiPassword_Cambia_PasswordDispositiva, .RibbonButton_SistemaUtenteAttivo_Cambia}
+                b.PerformClick()
+            Next
+            Assert.Equal({"Totale Pazienti 0", "Totale richieste 0", "Totale personale 0", "Primariati", "Regimi", "Tipo richiesta", "Utente", "Dispositiva", "Login applicazione"}, aAperte)
+            ' The empty code tables open on a new code, so closing them asks whether to save it.
+            Assert.Equal(Enumerable.Repeat("Scheda non registrata. Registro i dati modificati?", 3), oFinestre.Messaggi)
+            .RibbonButton_SistemaApplicazione_Chiudi.PerformClick()
+        End With
+        Assert.True(oPrincipale.IsDisposed)
     End Sub
 
 End Class

@@ -204,4 +204,40 @@ Public Class TestPazienti
         oElenco.Close()
     End Sub
 
+    <Fact>
+    Public Sub MenuDelleGriglieDellaScheda()
+        Dim iID As Integer = NuovoPaziente("Verdi", "Anna")
+        Esegui("INSERT INTO Paziente_Cartella (IDPaziente, Cartella_Numero) VALUES (?, '0000000001')", iID)
+        Esegui("INSERT INTO Paziente_Cartella (IDPaziente, Cartella_Numero) VALUES (?, '0000000002')", iID)
+        Esegui("INSERT INTO Paziente_Ricovero (IDPaziente, IDCartella, IDPrimariato, IDRegime) VALUES (?, 1, 1, 1)", iID)
+        Esegui("INSERT INTO Paziente_Ricovero (IDPaziente, IDCartella, IDPrimariato, IDRegime) VALUES (?, 1, 1, 1)", iID)
+        Esegui("INSERT INTO Paziente_Richiesta (IDPaziente, IDCartella, IDRicovero, IDTipoRichiesta, DataRichiesta, DataConsegna, Richiedente, Spedita, Delega) " &
+               "VALUES (?, 1, 1, 1, '2026-03-01 00:00:00', '2026-03-02 00:00:00', 'Avv. Neri', 0, 0)", iID)
+        oFinestre.Quando(Of FrmPaziente)(Sub(f)
+                                             f.RibbonButton_HomeAzione_Modifica.PerformClick()
+                                             Clic(f.dgrCartelle, 0)
+                                             f.tsmiCartelle_Cancella.PerformClick()
+                                             Clic(f.dgrRicoveri, 0)
+                                             f.tsmiRicoveri_Cancella.PerformClick()
+                                             Clic(f.dgrRichieste, 0)
+                                             f.tsmiRichieste_AnnullaData_ConsegnataIl.PerformClick()
+                                             Clic(f.dgrRicoveri, 1)
+                                             f.tsmiRicoveri_Cancella.PerformClick()
+                                             Clic(f.dgrCartelle, 1)
+                                             f.tsmiCartelle_Cancella.PerformClick()
+                                             f.RibbonButton_HomeAzione_Annulla.PerformClick()
+                                             f.Close()
+                                         End Sub)
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        DoppioClic(oElenco.dgr)
+
+        Assert.Equal({"Sei sicuro di voler procedere alla cancellazione?", "Non è possibile cancellare una cartella con dei ricoveri." & vbCrLf & "Cancellare prima tutti i ricoveri.",
+                      "Sei sicuro di voler procedere alla cancellazione?", "Non è possibile cancellare un ricovero con delle richieste." & vbCrLf & "Cancellare prima tutte le richieste.",
+                      "Sei sicuro di voler procedere alla cancellazione?", "Sei sicuro di voler procedere alla cancellazione?"}, oFinestre.Messaggi)
+        Assert.Equal(DBNull.Value, Esegui("SELECT DataConsegna FROM Paziente_Richiesta"))
+        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente_Ricovero"))
+        Assert.Equal("0000000001", Esegui("SELECT Cartella_Numero FROM Paziente_Cartella"))
+        oElenco.Close()
+    End Sub
+
 End Class
