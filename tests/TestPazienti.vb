@@ -240,4 +240,30 @@ Public Class TestPazienti
         oElenco.Close()
     End Sub
 
+    <Fact>
+    Public Sub AnteprimaDelleColonneScelte()
+        NuovoPaziente("Verdi", "Anna")
+        Dim oElenco As FrmPaziente_Elenco = ApriElenco()
+        Dim aColonne As New List(Of String)
+        oFinestre.Quando(Of FrmSelezionaColonne)(Sub(f)
+                                                     For Each oVoce As ListViewItem In f.lvSelezionaColonna.Items
+                                                         aColonne.Add(oVoce.Text)
+                                                     Next
+                                                     f.lvSelezionaColonna.Items(1).Checked = False
+                                                     f.btnSeleziona.PerformClick()
+                                                 End Sub)
+        oFinestre.Quando(Of PrintPreviewDialog)(Sub(f)
+                                                    For Each sColonna As String In {"ID", "Cognome", "Nome"}
+                                                        aColonne.Add(sColonna & "=" & oElenco.dgr.Splits(0).DisplayColumns(sColonna).Visible)
+                                                    Next
+                                                    f.Close()
+                                                End Sub)
+        oElenco.RibbonButton_HomeStampa_Anteprima.PerformClick()
+
+        Assert.Equal({"ID", "Cognome", "Nome", "Nato/a il"}, aColonne.GetRange(0, 4))
+        Assert.Equal({"ID=False", "Cognome=False", "Nome=True"}, aColonne.GetRange(aColonne.Count - 3, 3))
+        Assert.True(oElenco.dgr.Splits(0).DisplayColumns("Cognome").Visible)
+        oElenco.Close()
+    End Sub
+
 End Class
