@@ -52,7 +52,6 @@ Partial Class FrmSelezionaColonne
         'btnAnnulla
         '
         Me.btnAnnulla.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnAnnulla.ImageIndex = 1
         Me.btnAnnulla.ImageList = Me.ImageList1
         Me.btnAnnulla.Location = New System.Drawing.Point(191, 225)
         Me.btnAnnulla.Name = "btnAnnulla"
@@ -65,7 +64,6 @@ Partial Class FrmSelezionaColonne
         'btnSeleziona
         '
         Me.btnSeleziona.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnSeleziona.ImageIndex = 0
         Me.btnSeleziona.ImageList = Me.ImageList1
         Me.btnSeleziona.Location = New System.Drawing.Point(13, 225)
         Me.btnSeleziona.Name = "btnSeleziona"
