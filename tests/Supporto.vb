@@ -114,6 +114,50 @@ Public Module Ambiente
 
 End Module
 
+''' <summary>A test on a fresh archive, whose windows are answered by oFinestre.</summary>
+Public MustInherit Class ProvaArchivio
+    Implements IDisposable
+
+    Protected ReadOnly oFinestre As New Finestre
+
+    Protected Sub New()
+        PreparaArchivio()
+    End Sub
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        oFinestre.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>
+''' A test that starts from the main window of a logged-in user with every right (rossi); the
+''' rows a test needs before the window loads its code tables are written by oDati.
+''' </summary>
+Public MustInherit Class ProvaDalPrincipale
+    Inherits ProvaArchivio
+
+    Protected ReadOnly oPrincipale As MDIPrincipale
+    Protected ReadOnly iIDUtente As Integer
+
+    Protected Sub New()
+        Me.New(Nothing)
+    End Sub
+
+    Protected Sub New(ByVal oDati As Action)
+        iIDUtente = CreaUtente("rossi", "segreta", 1, 15)
+        Accedi("rossi")
+        If oDati IsNot Nothing Then oDati()
+        oPrincipale = ApriPrincipale()
+    End Sub
+
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
+        oPrincipale.Close()
+    End Sub
+
+End Class
+
 ''' <summary>
 ''' Answers the modal windows a job opens. A WinForms timer looks for each modal form newly shown:
 ''' a message box is recorded and answered with Risposta; any other form goes to the action the test

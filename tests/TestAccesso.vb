@@ -4,17 +4,7 @@ Imports System.Linq
 ''' Login through FrmLogin's own OK button, and the main window's rights for the user logged in.
 ''' </summary>
 Public Class TestAccesso
-    Implements IDisposable
-
-    Private ReadOnly oFinestre As New Finestre
-
-    Public Sub New()
-        PreparaArchivio()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-    End Sub
+    Inherits ProvaArchivio
 
     <Fact>
     Public Sub LoginConPasswordGiustaESbagliata()

@@ -3,20 +3,9 @@
 ''' shipped schema.
 ''' </summary>
 Public Class TestArchivio
-    Implements IDisposable
+    Inherits ProvaArchivio
 
-    Private ReadOnly dc As Object
-    Private ReadOnly oFinestre As New Finestre
-
-    Public Sub New()
-        PreparaArchivio()
-        dc = Connessione()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-        Assert.Empty(oFinestre.Messaggi)
-    End Sub
+    Private ReadOnly dc As Object = Connessione()
 
     <Fact>
     Public Sub UtenteAccedeECambiaLePassword()

@@ -6,17 +6,7 @@ Imports System.Text
 ''' four small dBase III tables that the test writes.
 ''' </summary>
 Public Class TestImportazione
-    Implements IDisposable
-
-    Private ReadOnly oFinestre As New Finestre
-
-    Public Sub New()
-        PreparaArchivio()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-    End Sub
+    Inherits ProvaArchivio
 
     ''' <summary>Writes a dBase III table: aCampi as "NAME:type:length", values by field order.</summary>
     Private Shared Sub ScriviDBF(ByVal sFile As String, ByVal aCampi() As String, ByVal ParamArray aRighe()() As Object)

@@ -3,23 +3,7 @@
 ''' ribbon buttons as the user drives them, from the main window's start.
 ''' </summary>
 Public Class TestPazienti
-    Implements IDisposable
-
-    Private ReadOnly oFinestre As New Finestre
-    Private ReadOnly oPrincipale As MDIPrincipale
-    Private ReadOnly iIDUtente As Integer
-
-    Public Sub New()
-        PreparaArchivio()
-        iIDUtente = CreaUtente("rossi", "segreta", 1, 15)
-        Accedi("rossi")
-        oPrincipale = ApriPrincipale()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-        oPrincipale.Close()
-    End Sub
+    Inherits ProvaDalPrincipale
 
     Private Function NuovoPaziente(ByVal sCognome As String, ByVal sNome As String) As Integer
         Esegui("INSERT INTO Paziente (Cognome, Nome, DataNascita, Sesso, Lock_IDUsers) VALUES (?, ?, '1960-05-04 00:00:00', 'M', 0)", sCognome, sNome)

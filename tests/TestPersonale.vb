@@ -3,23 +3,7 @@
 ''' ribbon buttons.
 ''' </summary>
 Public Class TestPersonale
-    Implements IDisposable
-
-    Private ReadOnly oFinestre As New Finestre
-    Private ReadOnly oPrincipale As MDIPrincipale
-    Private ReadOnly iIDUtente As Integer
-
-    Public Sub New()
-        PreparaArchivio()
-        iIDUtente = CreaUtente("rossi", "segreta", 1, 15)
-        Accedi("rossi")
-        oPrincipale = ApriPrincipale()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-        oPrincipale.Close()
-    End Sub
+    Inherits ProvaDalPrincipale
 
     Private Shared Sub Compila(ByVal f As FrmPersonale, ByVal sUsername As String)
         f.editTitolo.Text = "Dott."

@@ -5,29 +5,20 @@ Imports System.IO
 ''' context-menu actions on the rows the user selects.
 ''' </summary>
 Public Class TestRichieste
-    Implements IDisposable
+    Inherits ProvaDalPrincipale
 
-    Private ReadOnly oFinestre As New Finestre
-    Private ReadOnly oPrincipale As MDIPrincipale
-    Private ReadOnly iAnno As Integer = Now.Year
+    Private Shared ReadOnly iAnno As Integer = Now.Year
 
     Public Sub New()
-        PreparaArchivio()
-        CreaUtente("rossi", "segreta", 1, 15)
-        Accedi("rossi")
-        Esegui("INSERT INTO LTTipoRichiesta (Codice, Descrizione) VALUES ('CC', 'Copia cartella')")
-        Esegui("INSERT INTO Paziente (Cognome, Nome) VALUES ('Verdi', 'Anna')")
-        Esegui("INSERT INTO Paziente_Cartella (IDPaziente, Cartella_Numero) VALUES (1, '0000000001')")
-        Esegui("INSERT INTO Paziente_Ricovero (IDPaziente, IDCartella, IDPrimariato, IDRegime) VALUES (1, 1, 1, 1)")
-        Richiesta(iAnno & "-03-01", Nothing, "Avv. Neri")
-        Richiesta(iAnno & "-04-01", iAnno & "-04-10 00:00:00", "Paziente")
-        Richiesta(iAnno - 1 & "-05-01", Nothing, "Paziente")
-        oPrincipale = ApriPrincipale()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-        oPrincipale.Close()
+        MyBase.New(Sub()
+                       Esegui("INSERT INTO LTTipoRichiesta (Codice, Descrizione) VALUES ('CC', 'Copia cartella')")
+                       Esegui("INSERT INTO Paziente (Cognome, Nome) VALUES ('Verdi', 'Anna')")
+                       Esegui("INSERT INTO Paziente_Cartella (IDPaziente, Cartella_Numero) VALUES (1, '0000000001')")
+                       Esegui("INSERT INTO Paziente_Ricovero (IDPaziente, IDCartella, IDPrimariato, IDRegime) VALUES (1, 1, 1, 1)")
+                       Richiesta(iAnno & "-03-01", Nothing, "Avv. Neri")
+                       Richiesta(iAnno & "-04-01", iAnno & "-04-10 00:00:00", "Paziente")
+                       Richiesta(iAnno - 1 & "-05-01", Nothing, "Paziente")
+                   End Sub)
     End Sub
 
     Private Shared Sub Richiesta(ByVal sData As String, ByVal sUltimata As String, ByVal sRichiedente As String)
@@ -35,13 +26,6 @@ Public Class TestRichieste
                "Bolla_Data, Bolla_Numero, Richiedente, Spedita, Delega) VALUES (1, 1, 1, 1, ?, ?, 1, ?, 'B1', ?, 0, 0)",
                sData & " 00:00:00", sUltimata, sData & " 00:00:00", sRichiedente)
     End Sub
-
-    Private Function ApriElenco() As FrmRichiesta_Elenco
-        Dim oElenco As FrmRichiesta_Elenco = Nothing
-        oFinestre.Quando(Of FrmRichiesta_Elenco)(Sub(f) oElenco = f)
-        oPrincipale.RibbonButton_Archivio_Richieste.PerformClick()
-        Return oElenco
-    End Function
 
     <Fact>
     Public Sub ElencoPerPeriodoDaUltimareEFiltro()

@@ -2,22 +2,7 @@
 ''' The code tables (Riferimenti › Lookup table › Primariati), opened from the main window.
 ''' </summary>
 Public Class TestTabelleCodici
-    Implements IDisposable
-
-    Private ReadOnly oFinestre As New Finestre
-    Private ReadOnly oPrincipale As MDIPrincipale
-
-    Public Sub New()
-        PreparaArchivio()
-        CreaUtente("rossi", "segreta", 1, 15)
-        Accedi("rossi")
-        oPrincipale = ApriPrincipale()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-        oPrincipale.Close()
-    End Sub
+    Inherits ProvaDalPrincipale
 
     <Fact>
     Public Sub AggiungeModificaECancellaCodici()

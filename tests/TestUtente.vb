@@ -2,22 +2,7 @@
 ''' Strumenti › Password and Sistema › Utente attivo of the main window, as a logged-in user runs them.
 ''' </summary>
 Public Class TestUtente
-    Implements IDisposable
-
-    Private ReadOnly oFinestre As New Finestre
-    Private ReadOnly oPrincipale As MDIPrincipale
-
-    Public Sub New()
-        PreparaArchivio()
-        CreaUtente("rossi", "segreta", 1, 15)
-        Accedi("rossi")
-        oPrincipale = ApriPrincipale()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        oFinestre.Dispose()
-        oPrincipale.Close()
-    End Sub
+    Inherits ProvaDalPrincipale
 
     <Fact>
     Public Sub CambioPasswordUtente()
