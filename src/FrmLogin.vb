@@ -32,6 +32,10 @@ Public Class FrmLogin : Inherits C1.Win.C1Ribbon.C1RibbonForm
             FrmMainWindow.ShowDialog()
 
             Me.Close()
+            ' An Application.Exit inside the dialog (Chiudi, a new password) may already have closed
+            ' this form, and its quit message ended only the dialog: the application's loop ends here.
+            My.Application.ApplicationContext.MainForm = Nothing
+            Application.ExitThread()
         Else
             intLoginAttempts = intLoginAttempts + 1
             If intLoginAttempts >= 3 Then

@@ -383,6 +383,7 @@ Partial Public Class FrmPaziente
                             ' through Table_Delete using iID.
                             oDataRowView.Delete()
                             Table_Delete(oDataConnection, oDataAdapter, iID)
+                            bEffettuataModifica = True
                             ' After a delete the first record is shown. When none remain, the form
                             ' closes.
                             If oDataView.Count > 0 Then

@@ -806,7 +806,7 @@ Partial Class FrmPaziente
         Me.MinimizeBox = False
         Me.Name = "FrmPaziente"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Personale"
+        Me.Text = "Paziente"
         Me.VisualStyleHolder = C1.Win.C1Ribbon.VisualStyle.Office2007Black
         CType(Me.C1Ribbon1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.C1StatusBar1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -70,11 +70,11 @@ Public Class FrmPaziente_Elenco
     End Sub
 
     Private Sub RibbonButton_HomeStampa_Anteprima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_HomeStampa_Anteprima.Click
-        StampaElenco(dgr, "Elenco Richieste")
+        StampaElenco(dgr, "Elenco Pazienti")
     End Sub
 
     Private Sub RibbonButton_HomeStampa_Stampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_HomeStampa_Stampa.Click
-        StampaElenco(dgr, "Elenco Richieste")
+        StampaElenco(dgr, "Elenco Pazienti")
     End Sub
 
     Private Sub RibbonButton_HomeFinestra_Chiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_HomeFinestra_Chiudi.Click

@@ -162,13 +162,11 @@ Public Class Users
             sUser_Password = IIf(dr(0).Item("Password") Is System.DBNull.Value, _
                                  "", _
                                  dr(0).Item("Password"))
-            ' Password_UC and PasswordDispositiva_UC must not be null, since converting DBNull to
-            ' Date throws.
-            xUser_Password_UC = CType(dr(0).Item("Password_UC"), Date)
+            xUser_Password_UC = dr(0).Item("Password_UC")
             sUser_PasswordDispositiva = IIf(dr(0).Item("PasswordDispositiva") Is System.DBNull.Value, _
                                  "", _
                                  dr(0).Item("PasswordDispositiva"))
-            xUser_PasswordDispositiva_UC = CType(dr(0).Item("PasswordDispositiva_UC"), Date)
+            xUser_PasswordDispositiva_UC = dr(0).Item("PasswordDispositiva_UC")
             sUser_PasswordSalt = IIf(dr(0).Item("PasswordSalt") Is System.DBNull.Value, _
                                  "", _
                                  dr(0).Item("PasswordSalt"))

@@ -60,13 +60,13 @@ Public Module Ambiente
         Return oDB.dcDBArchCartelle
     End Function
 
-    ''' <summary>Adds a user to Personale with its password hashed as the program hashes it.</summary>
+    ''' <summary>Adds a user to Personale with its password hashed as the program hashes it, and no password dispositiva.</summary>
     Public Function CreaUtente(ByVal sUsername As String, ByVal sPassword As String, ByVal iRuolo As Integer, ByVal iAutorizzazione As Integer) As Integer
         Dim oHash As New HashHelper
         Dim aSalt() As Byte = oHash.CreateSaltValue()
         Dim sHash As String = Convert.ToBase64String(oHash.CreateDBPassword(sPassword, aSalt))
         Esegui("INSERT INTO Personale (Account, Titolo, Nominativo, Area, Ruolo, Autorizzazione, Username, Password, Password_UC, PasswordDispositiva, PasswordDispositiva_UC, PasswordSalt) " &
-               "VALUES (0, 'Dott.', ?, 1, ?, ?, ?, ?, '2026-01-01 00:00:00', '', '2026-01-01 00:00:00', ?)",
+               "VALUES (0, 'Dott.', ?, 1, ?, ?, ?, ?, '2026-01-01 00:00:00', '', NULL, ?)",
                "Utente " & sUsername, iRuolo, iAutorizzazione, sUsername, sHash, Convert.ToBase64String(aSalt))
         Return CInt(Esegui("SELECT ID FROM Personale WHERE Username = ?", sUsername))
     End Function

@@ -97,6 +97,7 @@ Public Class TestPazienti
         Assert.Equal(0L, Esegui("SELECT COUNT(*) FROM Paziente WHERE ID = ?", iIDSenza))
         Assert.Equal({"Sei sicuro di voler Cancellare la scheda?", "Paziente con riferimento in altre tabelle. Cancellazione negata.",
                       "Sei sicuro di voler Cancellare la scheda?"}, oFinestre.Messaggi)
+        Assert.Equal("Totale Pazienti 1", oElenco.dgr.Caption)
         oElenco.Close()
     End Sub
 

@@ -31,6 +31,7 @@ Public Class TestPersonale
         Assert.Equal(1L, Esegui("SELECT Autorizzazione FROM Personale WHERE Username = 'neri'"))
         Dim oUser As New Users With {.dc = Connessione()}
         Assert.True(oUser.IsLogin("neri", "pw1"))
+        Assert.Equal("neri", oUser.GetLogin("neri").Identity.Name)
         Assert.Equal(2, oElenco.dgr.Splits(0).Rows.Count)
         oElenco.Close()
     End Sub
