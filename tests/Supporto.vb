@@ -100,6 +100,16 @@ Public Module Ambiente
         g.EndEdit()
     End Sub
 
+    ''' <summary>
+    ''' The user presses a key on the control that has the focus (a grid keeps it while a cell is
+    ''' edited): Mono's message loop pre-processes the key, then the control's window gets it.
+    ''' </summary>
+    Public Sub Premi(ByVal oControl As Control, ByVal eTasto As Keys)
+        Dim m As Message = Message.Create(oControl.Handle, &H100, New IntPtr(eTasto), IntPtr.Zero)
+        If oControl.PreProcessControlMessage(m) = PreProcessControlState.MessageProcessed Then Return
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oControl, New Object() {m})
+    End Sub
+
     ''' <summary>The user types into the filter bar box under a grid column.</summary>
     Public Sub Filtra(ByVal g As DataGridView, ByVal sCaption As String, ByVal sTesto As String)
         For Each c As Control In g.Controls

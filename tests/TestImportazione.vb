@@ -53,7 +53,7 @@ Public Class TestImportazione
                   New Object() {"C100", "P2", "ARMADIO 3"}, New Object() {"C200", "P1", ""})
         ScriviDBF("dbf/RICOVERO.DBF", {"CODCARTELL:C:10", "PRIMARIATO:N:3", "REGIME:N:3", "CODRICOVER:C:10", "DATAACCETT:D:8", "DATADIMISS:D:8",
                                       "TRASFERITO:C:10", "DIAGNOSI1:C:20", "DIAGNOSI2:C:20", "DIAGNOSI3:C:20", "DIAGNOSI4:C:20"},
-                  New Object() {"C200", 2, 1, "R1", #1/10/2001#, #1/20/2001#, "", "PSORIASI", "", "", ""})
+                  New Object() {"C200", 2, 1, "R1", #1/10/2001#, #1/20/2001#, "", "PSORIASI", " VOLGARE", "", ""})
         ScriviDBF("dbf/RICHIEST.DBF", {"CODCARTELL:C:10", "CODRICOVER:C:10", "TIPORICHIE:N:3", "DATARICHIE:D:8", "DATAULTIMA:D:8", "DATACONSEG:D:8",
                                       "DATARESTIT:D:8", "NUMCOPIE:N:3", "DATABOLLA:D:8", "NUMBOLLA:C:10", "RICHIEDENT:C:20", "CONSEGNATA:C:20",
                                       "SPEDITA:C:1", "DELEGA:C:1"},
@@ -70,7 +70,7 @@ Public Class TestImportazione
         Assert.NotNull(iRossi)
         Assert.Equal(CLng(iBianchi), CLng(Esegui("SELECT IDPaziente FROM Paziente_Cartella WHERE Cartella_Numero = 'C100' AND Note = 'ARMADIO 3'")))
         Dim iCartella As Object = Esegui("SELECT ID FROM Paziente_Cartella WHERE Cartella_Numero = 'C200' AND IDPaziente = ?", iRossi)
-        Dim iRicovero As Object = Esegui("SELECT ID FROM Paziente_Ricovero WHERE IDCartella = ? AND IDPaziente = ? AND IDPrimariato = 2 AND IDRegime = 1 AND Ricovero_Numero = 'R1'", iCartella, iRossi)
+        Dim iRicovero As Object = Esegui("SELECT ID FROM Paziente_Ricovero WHERE IDCartella = ? AND IDPaziente = ? AND IDPrimariato = 2 AND IDRegime = 1 AND Ricovero_Numero = 'R1' AND Diagnosi = 'Psoriasi volgare'", iCartella, iRossi)
         Assert.NotNull(iRicovero)
         Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente_Richiesta WHERE IDRicovero = ? AND IDCartella = ? AND IDPaziente = ? AND IDTipoRichiesta = 3 " &
                                 "AND NumeroCopie = 2 AND Bolla_Numero = 'B77' AND Spedita = 1 AND Delega = 0", iRicovero, iCartella, iRossi))

@@ -900,6 +900,13 @@ Namespace Global.C1.Win.C1TrueDBGrid
             If e.Button <> MouseButtons.Right Then MyBase.OnMouseDown(e)
         End Sub
 
+        ' Under Mono the grid keeps the focus while a cell is edited and hands each key to the editor
+        ' as well: Up and Down have already changed a drop-down's item, so they don't move the row.
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            If TypeOf EditingControl Is ValueItemEditor AndAlso (e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down) Then Return True
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+
         ' Creating the window, joining a form and being disposed move the DataGridView's current cell
         ' by itself.
         Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)

@@ -106,14 +106,16 @@ Namespace Global.Microsoft.Data.Odbc
             Return True
         End Function
 
-        ' Text (C) is trimmed, N/F without decimals give Integer (Long from 10 digits), with decimals
-        ' Double, D gives Date, L gives Boolean; a blank or unreadable value gives DBNull.
+        ' Text (C) loses only its right padding, N/F without decimals give Integer (Long from 10
+        ' digits), with decimals Double, D gives Date, L gives Boolean; a blank or unreadable value
+        ' gives DBNull.
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
                 Dim c As Campo = Nothing
                 If Not dCampi.TryGetValue(name, c) Then Throw New IndexOutOfRangeException(name)
-                Dim s As String = oCodifica.GetString(aDati, iInizio + iRecord * iLungRecord + c.Posizione, c.Lunghezza).Trim
+                Dim s As String = oCodifica.GetString(aDati, iInizio + iRecord * iLungRecord + c.Posizione, c.Lunghezza).TrimEnd
                 If s = "" Then Return System.DBNull.Value
+                If c.Tipo <> "C"c Then s = s.TrimStart
                 Select Case c.Tipo
                     Case "N"c, "F"c
                         If c.Decimali > 0 Then Return Double.Parse(s, CultureInfo.InvariantCulture)
