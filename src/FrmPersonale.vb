@@ -546,6 +546,7 @@ Public Class FrmPersonale
                             Table_Delete(oDataConnection,
                                          oDataAdapter,
                                          Me.iID)
+                            bEffettuataModifica = True
                             ' After a delete the form moves to the first record, or closes when
                             ' none are left. Closing in view mode brings no save prompt.
                             If oDataView.Count > 0 Then

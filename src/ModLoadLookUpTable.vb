@@ -78,7 +78,7 @@ Module ModLoadLookUpTable
 
     ''' <summary>
     ''' dt is replaced by a copy, so the caller's previous table object is left untouched. The blank
-    ''' and -1 rows are appended after the copied rows.
+    ''' row comes before the copied rows and the -1 row after them.
     ''' </summary>
     Sub CopyLookUpTable(ByVal dtOrigine As DataTable, ByRef dt As DataTable, ByVal bVoceVuota As Boolean, ByVal bVoceAltro As Boolean)
     '{
@@ -95,7 +95,7 @@ Module ModLoadLookUpTable
                 dr = dt.NewRow
                 dr(0) = 0
                 dr(1) = ""
-                dt.Rows.Add(dr)
+                dt.Rows.InsertAt(dr, 0)
             End If
 
             'Aggiunge la riga altro

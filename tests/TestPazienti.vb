@@ -191,12 +191,13 @@ Public Class TestPazienti
 
     <Fact>
     Public Sub FrecceNelleTendineDellaSecondaRiga()
-        Esegui("INSERT INTO LTPrimariato (Codice, Descrizione) VALUES ('DER', 'Dermatologia')")
-        Esegui("INSERT INTO LTRegime (Codice, Descrizione) VALUES ('DH', 'Day hospital')")
+        Esegui("INSERT INTO LTPrimariato (Codice, Descrizione) VALUES ('DER', 'Dermatologia'), ('ALL', 'Allergologia')")
+        Esegui("INSERT INTO LTRegime (Codice, Descrizione) VALUES ('DH', 'Day hospital'), ('RO', 'Ordinario')")
         Dim iID As Integer = NuovoPaziente("Verdi", "Anna")
         Esegui("INSERT INTO Paziente_Cartella (IDPaziente, Cartella_Numero) VALUES (?, '0000000001')", iID)
         Esegui("INSERT INTO Paziente_Ricovero (IDPaziente, IDCartella, IDPrimariato, IDRegime, DataAccettazione, DataDimissione) " &
                "VALUES (?, 1, 1, 1, '2026-01-01 00:00:00', '2026-01-02 00:00:00')", iID)
+        Dim aScelti As New List(Of String)
         oFinestre.Quando(Of FrmPaziente)(Sub(f)
                                              Dim gV As DataGridView = f.dgrRicoveri
                                              f.RibbonButton_HomeAzione_Modifica.PerformClick()
@@ -204,8 +205,10 @@ Public Class TestPazienti
                                              Clic(f.dgrCartelle, 0)
                                              For Each sColonna As String In {"Primariato", "Regime"}
                                                  Clic(gV, 1, sColonna)
-                                                 gV.BeginEdit(True)
-                                                 Premi(gV, Keys.Up)
+                                                 Premi(gV, Keys.F2)
+                                                 Premi(gV, Keys.Down)
+                                                 Premi(gV, Keys.Down)
+                                                 aScelti.Add(gV.EditingControl.Text)
                                              Next
                                              Scrivi(gV, 1, "Accettazione", #3/1/2026#.ToShortDateString())
                                              Scrivi(gV, 1, "Dimissione", #3/5/2026#.ToShortDateString())
@@ -217,7 +220,8 @@ Public Class TestPazienti
         DoppioClic(oElenco.dgr)
 
         Assert.Empty(oFinestre.Messaggi)
-        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente_Ricovero WHERE IDPrimariato = 1 AND IDRegime = 1 AND DataDimissione LIKE '2026-03-05%'"))
+        Assert.Equal({"Dermatologia", "Ordinario"}, aScelti)
+        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente_Ricovero WHERE IDPrimariato = 1 AND IDRegime = 2 AND DataDimissione LIKE '2026-03-05%'"))
         oElenco.Close()
     End Sub
 

@@ -39,25 +39,33 @@ Public Class TestPersonale
     <Fact>
     Public Sub ModificaECancellaUtente()
         Dim iID As Integer = CreaUtente("neri", "pw1", 1, 1)
-        Dim lBloccata As Object = Nothing, sSalvato As Object = Nothing
+        Dim lBloccata As Object = Nothing, sSalvato As Object = Nothing, bCancella As Boolean = False
         oFinestre.Quando(Of FrmPersonale)(Sub(f)
                                               f.RibbonButton_HomeSpostamento_Inizio.PerformClick()
-                                              f.RibbonButton_HomeAzione_Modifica.PerformClick()
-                                              lBloccata = Esegui("SELECT Lock_IDUsers FROM Personale WHERE ID = ?", iID)
-                                              f.editNominativo.Text = "Neri Carla"
-                                              f.RibbonButton_HomeAzione_Registra.PerformClick()
-                                              sSalvato = Esegui("SELECT Nominativo FROM Personale WHERE ID = ? AND Lock_IDUsers = 0", iID)
-                                              f.RibbonButton_HomeAzione_Cancella.PerformClick()
+                                              If bCancella Then
+                                                  f.RibbonButton_HomeAzione_Cancella.PerformClick()
+                                              Else
+                                                  f.RibbonButton_HomeAzione_Modifica.PerformClick()
+                                                  lBloccata = Esegui("SELECT Lock_IDUsers FROM Personale WHERE ID = ?", iID)
+                                                  f.editNominativo.Text = "Neri Carla"
+                                                  f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                                  sSalvato = Esegui("SELECT Nominativo FROM Personale WHERE ID = ? AND Lock_IDUsers = 0", iID)
+                                              End If
                                               f.Close()
                                           End Sub)
         Dim oElenco As New FrmPersonale_Elenco
         oElenco.Show()
+        DoppioClic(oElenco.dgr)
+        Dim sTotale As String = oElenco.dgr.Caption
+        ' The delete comes in a visit of its own, with no save before it.
+        bCancella = True
         DoppioClic(oElenco.dgr)
 
         Assert.Equal({"Sei sicuro di voler Cancellare la scheda?"}, oFinestre.Messaggi)
         Assert.Equal(CLng(iIDUtente), lBloccata)
         Assert.Equal("Neri Carla", sSalvato)
         Assert.Equal(0L, Esegui("SELECT COUNT(*) FROM Personale WHERE ID = ?", iID))
+        Assert.Equal({"Totale personale 2", "Totale personale 1"}, {sTotale, oElenco.dgr.Caption})
         oElenco.Close()
     End Sub
 
