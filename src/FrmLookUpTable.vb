@@ -256,11 +256,11 @@ Public Class FrmLookUpTable
         '
         ' Aggiornamento BD
         '
-        oDataConnection.Open()
         Dim iSavePos As Integer, sSaveMode As String
         ' Setting this flag makes closing the form reload the shared dtComune table.
         sSaveMode = sModalitaForm : bEffettuataModifica = True
         Try
+            oDataConnection.Open()
             ' For a new row the label holds "0"; HandleRowUpdate replaces this value after the
             ' insert.
             iID = lblIDValue.Text
@@ -272,6 +272,7 @@ Public Class FrmLookUpTable
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
+            RemoveHandler oDataAdapter.RowUpdated, AddressOf HandleRowUpdate
             oDataConnection.Close()
         End Try
         ' After a delete the old ID is no longer found, so CercaID falls back to the first row. An
@@ -420,7 +421,12 @@ Public Class FrmLookUpTable
             Res = MessageBox.Show("Scheda non registrata. Registro i dati modificati?", "Attenzione", _
                                   MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             If Res = Windows.Forms.DialogResult.Yes Then
-                If CtrlValiditaForm() Then Registra()
+                If CtrlValiditaForm() Then
+                    Registra()
+                Else
+                    e.Cancel = True
+                    Exit Sub
+                End If
             End If
         End If
         '
