@@ -437,6 +437,7 @@ Partial Public Class FrmPaziente
                     InizializzaCampi(dgr.Row)
                     editCognome.Focus()
                 Else
+                    spUnLockRow(SQLDef_spUnLockRow(oDataConnection, sTabellaReLoad), iID)
                     MessageBox.Show("Errore nel caricamento dei dati", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             Else
@@ -493,6 +494,11 @@ Partial Public Class FrmPaziente
             spUnLockRow(SQLDef_spUnLockRow(oDataConnection, sTabellaReLoad), iID)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            sModalitaForm = SavedsModalitaForm
+            If sModalitaForm = "Nuovo" AndAlso drv IsNot Nothing Then drv.Delete()
+            AbilitaBtnToolBar()
+            AbilitaControlli(dgr.Row)
+            Return
         Finally
             oDataConnection.Close()
 
