@@ -343,9 +343,9 @@ Partial Public Class FrmPaziente
             dgrCartelle_InsertUpdate = bRes
         Catch e As Exception
             MessageBox.Show(e.Message)
-            ' Any exception also returns True, so the grid is never held on a row that cannot be
-            ' saved. The message box is the only trace of the failure.
-            dgrCartelle_InsertUpdate = True
+            ' Any exception returns False, so the grid keeps the row in edit and the pending
+            ' changes are not lost.
+            dgrCartelle_InsertUpdate = False
         Finally
             '
             ' Chiudo la connessione
@@ -530,7 +530,7 @@ Partial Public Class FrmPaziente
             dgrRicoveri_InsertUpdate = bRes
         Catch e As Exception
             MessageBox.Show(e.Message)
-            dgrRicoveri_InsertUpdate = True
+            dgrRicoveri_InsertUpdate = False
         Finally
             '
             ' Chiudo la connessione
@@ -737,7 +737,7 @@ Partial Public Class FrmPaziente
             dgrRichieste_InsertUpdate = bRes
         Catch e As Exception
             MessageBox.Show(e.Message)
-            dgrRichieste_InsertUpdate = True
+            dgrRichieste_InsertUpdate = False
         Finally
             '
             ' Chiudo la connessione
