@@ -87,6 +87,10 @@ Public Class MDIPrincipale
 
     Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_Primariati_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Primariati.Click
 
+        If dtComuni Is Nothing Then
+            MessageBox.Show("Archivio non disponibile.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         Dim oDsLTPrimariato As New dsLTPrimariato
         Dim oFrm As New FrmLookUpTable
 
@@ -111,6 +115,10 @@ Public Class MDIPrincipale
 
     Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_Regimi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Regimi.Click
 
+        If dtComuni Is Nothing Then
+            MessageBox.Show("Archivio non disponibile.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         Dim oDsLTRegime As New dsLTRegime
         Dim oFrm As New FrmLookUpTable
 
@@ -132,6 +140,10 @@ Public Class MDIPrincipale
 
     Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_TipoRichieste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_TipoRichieste.Click
 
+        If dtComuni Is Nothing Then
+            MessageBox.Show("Archivio non disponibile.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
         Dim oDsLTTipoRichiesta As New dsLTTipoRichiesta
         Dim oFrm As New FrmLookUpTable
 
