@@ -88,6 +88,7 @@ Module ModClient
                     System.Windows.Forms.MessageBox.Show("Impossibile accedere al server. L'utente potrebbe non disporre dell'autorizzazione necessaria per l'utilizzo della risorsa di rete. Per le autorizzazioni di accesso, contattare l'amministratore del server." & ChrW(13) & ChrW(10) & ChrW(13) & ChrW(10) & "Impossibile trovare il percorso di rete.", "Attenzione", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                     bConnectClientOK = False
                 Finally
+                    Call DeleteFile(sDriveLocale & sPathLocale & "\Database\Connect.bat")
                     P.Dispose()
                     cnClient.Close()
                 End Try
@@ -114,6 +115,7 @@ Module ModClient
 
             P.WaitForExit(5000)
             Call DeleteFile(sDriveLocale & sPathLocale & "\Database\Disconnect.bat")
+            P.Dispose()
 
         End If
 
