@@ -41,15 +41,19 @@ Module ModFunzioniApplicazione
                     If ofdFileWord.ShowDialog = DialogResult.OK Then
                         Doc = New WordDocument(ofdFileWord.FileName) 'Apro il file Word 
 
-                        ' Case-sensitive, whole-word matching: each placeholder must appear in the
-                        ' document with the same case and as a whole word.
-                        Doc.Replace(ModVarGlobali.sDoc_FoglioDelega_Nominativo, sNominativo, True, True)
-                        Doc.Replace(ModVarGlobali.sDoc_FoglioDelega_Bolla_Data, sData, True, True)
-                        Doc.Replace(ModVarGlobali.sDoc_FoglioDelega_Bolla_Numero, sNumero, True, True)
+                        Try
+                            ' Case-sensitive, whole-word matching: each placeholder must appear in the
+                            ' document with the same case and as a whole word.
+                            Doc.Replace(ModVarGlobali.sDoc_FoglioDelega_Nominativo, sNominativo, True, True)
+                            Doc.Replace(ModVarGlobali.sDoc_FoglioDelega_Bolla_Data, sData, True, True)
+                            Doc.Replace(ModVarGlobali.sDoc_FoglioDelega_Bolla_Numero, sNumero, True, True)
 
-                        ' Always saved, even if no placeholder matched. An earlier copy with the
-                        ' same name is overwritten.
-                        Doc.Save(ModVarGlobali.sDriveLocale & ModVarGlobali.sPathLocale & "\Word\Temp_" & ofdFileWord.SafeFileName) 'Comunque lo salvo
+                            ' Always saved, even if no placeholder matched. An earlier copy with the
+                            ' same name is overwritten.
+                            Doc.Save(ModVarGlobali.sDriveLocale & ModVarGlobali.sPathLocale & "\Word\Temp_" & ofdFileWord.SafeFileName) 'Comunque lo salvo
+                        Finally
+                            Doc.Close()
+                        End Try
                         If System.IO.File.Exists(ModVarGlobali.sDriveLocale & ModVarGlobali.sPathLocale & "\Word\Temp_" & ofdFileWord.SafeFileName) Then
                             System.Diagnostics.Process.Start(ModVarGlobali.sDriveLocale & ModVarGlobali.sPathLocale & "\Word\Temp_" & ofdFileWord.SafeFileName) 'Visualizzo il file Word 
                         End If

@@ -39,6 +39,11 @@ Namespace Global.Syncfusion.DocIO.DLS
         Public Sub Save(ByVal sFile As String)
             File.WriteAllText(sFile, sTesto, oCodifica)
         End Sub
+
+        ' Releases the document's text; the object is not used after this.
+        Public Sub Close()
+            sTesto = Nothing
+        End Sub
     End Class
 
 End Namespace
