@@ -173,51 +173,55 @@ Module ModFunzioniUtili
         f = New FrmSelezionaColonne
         f.dgr = dgr
         f.ShowDialog()
-        ' Nothing is hidden or printed unless the dialog closes with OK.
-        If f.DialogResult = DialogResult.OK Then
-            ' Nascondo le colonne non selezionate
-            i = 0
-            While i < f.lvSelezionaColonna.Items.Count
-                If Not f.lvSelezionaColonna.Items(i).Checked Then
-                    ' The list item text is used as the display column name, so it must match a
-                    ' column of split 0.
-                    dgr.Splits(0).DisplayColumns(f.lvSelezionaColonna.Items(i).Text).Visible = False
-                End If
-                i = i + 1
-            End While
-            ' ID is hidden regardless of the selection. The loop at the end makes only the listed
-            ' columns visible again.
-            dgr.Splits(0).DisplayColumns("ID").Visible = False
+        Try
+            ' Nothing is hidden or printed unless the dialog closes with OK.
+            If f.DialogResult = DialogResult.OK Then
+                ' Nascondo le colonne non selezionate
+                i = 0
+                While i < f.lvSelezionaColonna.Items.Count
+                    If Not f.lvSelezionaColonna.Items(i).Checked Then
+                        ' The list item text is used as the display column name, so it must match a
+                        ' column of split 0.
+                        dgr.Splits(0).DisplayColumns(f.lvSelezionaColonna.Items(i).Text).Visible = False
+                    End If
+                    i = i + 1
+                End While
+                ' ID is hidden regardless of the selection. The loop at the end makes only the listed
+                ' columns visible again.
+                dgr.Splits(0).DisplayColumns("ID").Visible = False
 
-            With dgr.PrintInfo
+                With dgr.PrintInfo
 
-                ' Imposto il font dell'intestazione
-                FontTitolo = New Font(.PageHeaderStyle.Font.Name, .PageHeaderStyle.Font.Size, System.Drawing.FontStyle.Italic)
-                .PageHeaderStyle.Font = FontTitolo
+                    ' Imposto il font dell'intestazione
+                    FontTitolo = New Font(.PageHeaderStyle.Font.Name, .PageHeaderStyle.Font.Size, System.Drawing.FontStyle.Italic)
+                    .PageHeaderStyle.Font = FontTitolo
 
-                ' Assegno intestazione della stampa
-                .PageHeader = sIntestazione
-                .RepeatColumnHeaders = True
+                    ' Assegno intestazione della stampa
+                    .PageHeader = sIntestazione
+                    .RepeatColumnHeaders = True
 
-                ' \p is replaced by the page number, while the timestamp is fixed when this line
-                ' runs.
-                .PageFooter = Now & " - Pagina: \p"
-                .UseGridColors = True
+                    ' \p is replaced by the page number, while the timestamp is fixed when this line
+                    ' runs.
+                    .PageFooter = Now & " - Pagina: \p"
+                    .UseGridColors = True
 
-                .PrintPreview()
+                    .PrintPreview()
 
-            End With
+                End With
 
-            ' Smarco le colonne nascoste
-            i = 0
-            While i < f.lvSelezionaColonna.Items.Count
-                ' Every listed column is made visible, including any that were hidden before
-                ' printing.
-                dgr.Splits(0).DisplayColumns(f.lvSelezionaColonna.Items(i).Text).Visible = True
-                i = i + 1
-            End While
+                ' Smarco le colonne nascoste
+                i = 0
+                While i < f.lvSelezionaColonna.Items.Count
+                    ' Every listed column is made visible, including any that were hidden before
+                    ' printing.
+                    dgr.Splits(0).DisplayColumns(f.lvSelezionaColonna.Items(i).Text).Visible = True
+                    i = i + 1
+                End While
 
-        End If
+            End If
+        Finally
+            f.Dispose()
+        End Try
 
     End Sub
 
@@ -295,6 +299,8 @@ Module ModFunzioniUtili
         Dim dc As C1DataColumn
         Dim dv As New DataView()
         Dim i As Integer
+        Dim iInizio As Integer
+        Dim iTermini As Integer
 
         ' Ciclo tutte le colonne per vedere se qualcuna va filtrata
         For Each dc In dgr.Columns
@@ -422,10 +428,11 @@ Module ModFunzioniUtili
                         ElseIf dc.FilterText = "False" Then
                             s.Append(dc.DataField & " = False")
                         Else
-                            s.Append(dc.DataField & " Not Is Null")
+                            s.Append(dc.DataField & " Is Not Null")
                         End If
 
                     Case "Date"
+                        iInizio = s.Length
                         If s.Length > 0 Then s.Append(" AND ")
                         If dc.Caption <> "ID" Then
                             ' "^" separates terms that are joined with AND, so
@@ -434,22 +441,27 @@ Module ModFunzioniUtili
                                 ' Ho impostato OR tra più filtri
                                 aTemp = dc.FilterText.Split("^")
                                 i = 0
+                                iTermini = 0
                                 s.Append("( ")
                                 While i < aTemp.Length
                                     ' Terms shorter than 10 characters are skipped, so an
                                     ' incomplete date such as "1/1/20" adds nothing.
                                     If aTemp(i).Length >= 10 Then
-                                        If i > 0 Then
+                                        If iTermini > 0 Then
                                             s.Append(" AND ")
                                         End If
                                         s.Append(ModFunzioniUtili.FiltraDataGrid_Date(aTemp(i), dc.DataField))
+                                        iTermini += 1
                                     End If
                                     i += 1
                                 End While
                                 s.Append(") ")
+                                If iTermini = 0 Then s.Length = iInizio
                             Else
                                 If dc.FilterText.Length >= 10 Then
                                     s.Append(ModFunzioniUtili.FiltraDataGrid_Date(dc.FilterText, dc.DataField))
+                                Else
+                                    s.Length = iInizio
                                 End If
                             End If
                         Else
@@ -697,7 +709,7 @@ Module ModFunzioniUtili
             If dData.Month = 1 Then
                 sData = "Gennaio"
             ElseIf dData.Month = 2 Then
-                sData = "Febbario"
+                sData = "Febbraio"
             ElseIf dData.Month = 3 Then
                 sData = "Marzo"
             ElseIf dData.Month = 4 Then
