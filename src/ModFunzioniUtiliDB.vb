@@ -21,7 +21,7 @@ Module ModFunzioniUtiliDB
             da.Fill(dt)
             ' Any returned row counts as a duplicate, and the warning is shown here, so callers
             ' need not show their own. On an exception the message is shown and the function
-            ' returns False.
+            ' returns True, so no duplicate is saved.
             If dt.Rows.Count > 0 Then
                 MessageBox.Show(sMessaggio, "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 EsisteDuplicato = True
@@ -30,6 +30,7 @@ Module ModFunzioniUtiliDB
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            EsisteDuplicato = True
         Finally
             da.Dispose()
             dt.Dispose()
@@ -42,7 +43,7 @@ Module ModFunzioniUtiliDB
         ' ritorna TRUE se il codice è già utilizzato 
         ' ritorna FALSE  in tutti gli altri casi
         '-----------------------------------------------------------------------------
-        Dim cm As OleDb.OleDbCommand
+        Dim cm As OleDb.OleDbCommand = Nothing
         Dim iOpenConnect As Integer
         Try
             iOpenConnect = dc.State
@@ -51,11 +52,15 @@ Module ModFunzioniUtiliDB
             End If
             cm = New OleDb.OleDbCommand(sSQL, dc)
             ' Any nonzero scalar means the code is in use. On an exception the message is shown
-            ' and the function returns False.
+            ' and the function returns True.
             CodiceUtilizzato = (cm.ExecuteScalar <> 0)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            CodiceUtilizzato = True
         Finally
+            If cm IsNot Nothing Then
+                cm.Dispose()
+            End If
             ' Only a connection this function opened is closed again, so a caller's open
             ' connection stays open.
             If iOpenConnect = ConnectionState.Closed Then
