@@ -28,6 +28,8 @@ Module ModImport
         Dim iResult As Integer
         Dim cmSQL As OleDb.OleDbCommand
         Dim oFrm As FrmStato
+        Dim dtInizio As Date = Now()
+        dtInizio = dtInizio.AddTicks(-(dtInizio.Ticks Mod TimeSpan.TicksPerSecond))
 
         Dim sConnectionString As String = "FILEDSN=DBFCartella.dsn;"
         dcODBC = New OdbcConnection(sConnectionString)
@@ -125,9 +127,10 @@ Module ModImport
             drODBC.Close()
 
             ' This runs only after all four tables are imported, because the folder step needed
-            ' the old patient code kept in Cellulare1. It blanks Cellulare1 on every patient row,
-            ' including rows that existed before this import.
-            cmSQL = New OleDb.OleDbCommand("UPDATE Paziente SET Cellulare1 = ''", dcSQL)
+            ' the old patient code kept in Cellulare1. It blanks Cellulare1 only on the patient rows
+            ' written by this import.
+            cmSQL = New OleDb.OleDbCommand("UPDATE Paziente SET Cellulare1 = '' WHERE IDUsersCreate = 0 AND DataCreate >= ?", dcSQL)
+            cmSQL.Parameters.AddWithValue("?", dtInizio)
             cmSQL.ExecuteNonQuery()
 
             MessageBox.Show("Importazione terminata.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -151,9 +154,12 @@ Module ModImport
         '***********************************************************************************************************
         Dim dr As DataRowView
         dr = ds.Tables(0).DefaultView.AddNew
-        ' COGNOME has no DBNull check. A null surname makes DirectCast throw, and that ends the
-        ' whole import.
-        dr("Cognome") = InizialeMaiuscola(DirectCast(drDBF("COGNOME"), String).ToLower)
+        ' A null surname becomes an empty string, like the other optional text fields.
+        If drDBF("COGNOME") IsNot DBNull.Value Then
+            dr("Cognome") = InizialeMaiuscola(DirectCast(drDBF("COGNOME"), String).ToLower)
+        Else
+            dr("Cognome") = ""
+        End If
         ' Missing optional text becomes an empty string rather than DBNull. DataNascita and Sesso
         ' are copied as they are, DBNull included.
         If drDBF("NOME") IsNot DBNull.Value Then
