@@ -74,7 +74,7 @@ Module ModSQL_DDL
         ' placeholder order.
         Dim cmdLockRow As OleDbCommand = New OleDbCommand(sLockRow, dcSQL)
         cmdLockRow.Parameters.Add(New OleDbParameter("@Lock_IDUsers", OleDbType.Integer, 0, "@Lock_IDUsers"))
-        cmdLockRow.Parameters.Add(New OleDbParameter("@Lock_DateTime", OleDbType.DBDate, 0, "@Lock_DateTime"))
+        cmdLockRow.Parameters.Add(New OleDbParameter("@Lock_DateTime", OleDbType.Date, 0, "@Lock_DateTime"))
         cmdLockRow.Parameters.Add(New OleDbParameter("@ID", OleDbType.Integer, 0, "@ID"))
 
         Return cmdLockRow
