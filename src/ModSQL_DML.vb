@@ -260,13 +260,14 @@ Module ModSQL_DML
             cmd.Parameters(0).Value = iID
 
             'ACCESSO AI DATI
-            Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+            Using dr As OleDb.OleDbDataReader = cmd.ExecuteReader
 
-            ' If no row has this ID, Read returns False and reading the fields throws. The error
-            ' is logged and the call returns False.
-            dr.Read()
-            DataRowView_Load(dr, oDataRowView)
-            dr.Close()
+                ' If no row has this ID, Read returns False and reading the fields throws. The error
+                ' is logged and the call returns False.
+                dr.Read()
+                DataRowView_Load(dr, oDataRowView)
+                dr.Close()
+            End Using
 
             Return True
         Catch ex As Exception
