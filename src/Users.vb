@@ -58,7 +58,7 @@ Public Class Users
                 End If
 
                 If CheckPassword(sPassword, _
-                                 CType(dr(0).Item("Password"), String), _
+                                 dr(0).Item("Password").ToString(), _
                                  CType(dr(0).Item("PasswordSalt"), String)) Then
                     Return True
                 Else
@@ -67,11 +67,11 @@ Public Class Users
 
 
             Else
-                ' An unknown user name ends the whole application instead of returning False.
+                ' An unknown user name shows a message and returns False.
                 MessageBox.Show("Utente non trovato", "Attenzione",
                                                     MessageBoxButtons.OK,
                                                     MessageBoxIcon.Error)
-                End
+                Return False
             End If
         Catch ex As System.IO.FileNotFoundException
             'File Not Found
