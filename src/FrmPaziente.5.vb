@@ -810,8 +810,8 @@ Partial Public Class FrmPaziente
     End Function
 
     ''' <summary>
-    ''' The close is never cancelled here. If the user answers No, or the data fails validation, the
-    ''' form closes without saving.
+    ''' If the user answers No the form closes without saving. If the user answers Yes and the data
+    ''' fails validation, the close is cancelled so the data can be corrected.
     ''' </summary>
     Private Sub Frm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Dim result As DialogResult
@@ -824,10 +824,13 @@ Partial Public Class FrmPaziente
             If result = Windows.Forms.DialogResult.Yes Then
                 If CtrlValiditaForm() Then
                     Call Registra()
+                Else
+                    e.Cancel = True
+                    Exit Sub
                 End If
             End If
         End If
-        ' Runs in every mode and whatever the answer, so the user's locks are released even when
+        ' Runs whenever the form closes, in every mode, so the user's locks are released even when
         ' nothing is saved.
         Call ModSQL_DML.spUnLockRow_All(ModSQL_DDL.SQLDef_spUnLockRow_All(Me.oDataConnection, sTabellaReLoad), ModVarGlobali.iUser_ID)
     End Sub

@@ -861,12 +861,15 @@ Public Class FrmPersonale
         If Me.sModalitaForm <> jModalitaSchedaVisione Then
             'vuol dire che non ho fatto il salvataggio e gli comunico che devo salvare
             Dim result As DialogResult = MessageBox.Show("Scheda non registrata. Registro i dati modificati?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
-            ' e.Cancel is never set, so the form closes even when the user answers No or
-            ' validation fails, and the unsaved data is dropped.
+            ' No closes the form and drops the unsaved data. Yes with data that fails validation
+            ' cancels the close, so the data can be corrected.
             If result = DialogResult.Yes Then
                 'Tenta la registrazione
                 If Me.CtrlValiditaForm Then
                     Me.Registra()
+                Else
+                    e.Cancel = True
+                    Exit Sub
                 End If
             End If
         End If
