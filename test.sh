@@ -5,6 +5,7 @@ cd "$(dirname "$0")"
 dotnet build tests/ArchCartDermo.Tests.vbproj -nologo -v q
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 mkdir -p tests/results
+rm -f tests/results/results.xml
 set +e
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/ArchCartDermo.Tests.dll -noshadow -parallel none -xml "$PWD/tests/results/results.xml" "$@" | tee tests/results/output.txt
 rc=${PIPESTATUS[0]}

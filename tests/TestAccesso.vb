@@ -17,6 +17,8 @@ Public Class TestAccesso
         Dim oLogin As New FrmLogin
         oLogin.Show()
 
+        oLogin.editUsername.Text = "nessuno"
+        oLogin.Ok.PerformClick()
         oLogin.editUsername.Text = "rossi"
         oLogin.editPassword.Text = "sbagliata"
         oLogin.Ok.PerformClick()
@@ -25,7 +27,8 @@ Public Class TestAccesso
         oLogin.Ok.PerformClick()
 
         Assert.Equal("Utente connesso: rossi", sStato)
-        Assert.Equal({"Utente sconosciuto. Riprovare con un altro Nome Utente e Password", "rossi autenticato con successo!"}, oFinestre.Messaggi)
+        Assert.Equal({"Utente non trovato", "Utente sconosciuto. Riprovare con un altro Nome Utente e Password",
+                      "Utente sconosciuto. Riprovare con un altro Nome Utente e Password", "rossi autenticato con successo!"}, oFinestre.Messaggi)
         Assert.True(oLogin.IsDisposed)
     End Sub
 

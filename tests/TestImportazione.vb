@@ -48,7 +48,8 @@ Public Class TestImportazione
         ScriviDBF("dbf/ANAGRAFI.DBF", {"COGNOME:C:20", "NOME:C:20", "DATANASCIT:D:8", "SESSO:C:1", "COMUNENASC:C:20", "INDIRIZZO:C:30", "CAP:C:5",
                                       "CITTA:C:20", "PROVINCIA:C:2", "TELEFONO1:C:15", "TELEFONO2:C:15", "TELEFONO3:C:15", "CODPAZIENT:C:8"},
                   New Object() {"ROSSI", "MARIO", #3/2/1950#, "M", "ROMA", "VIA APPIA 1", "00100", "ROMA", "RM", "06123", "", "", "P1"},
-                  New Object() {"BIANCHI", "ANNA", #7/8/1961#, "F", "", "", "", "", "", "", "", "", "P2"})
+                  New Object() {"BIANCHI", "ANNA", #7/8/1961#, "F", "", "", "", "", "", "", "", "", "P2"},
+                  New Object() {"", "LUCA", #1/2/1970#, "M", "", "", "", "", "", "", "", "", "P3"})
         ScriviDBF("dbf/CARTELLA.DBF", {"CODCARTELL:C:10", "CODPAZIENT:C:8", "CUSTODITA:C:20"},
                   New Object() {"C100", "P2", "ARMADIO 3"}, New Object() {"C200", "P1", ""})
         ScriviDBF("dbf/RICOVERO.DBF", {"CODCARTELL:C:10", "PRIMARIATO:N:3", "REGIME:N:3", "CODRICOVER:C:10", "DATAACCETT:D:8", "DATADIMISS:D:8",
@@ -59,6 +60,8 @@ Public Class TestImportazione
                                       "SPEDITA:C:1", "DELEGA:C:1"},
                   New Object() {"C200", "R1", 3, #2/1/2001#, "", "", "", 2, #2/3/2001#, "B77", "AVV. NERI", "", "S", "N"})
 
+        ' A patient already in the archive keeps the mobile number it has.
+        Esegui("INSERT INTO Paziente (Cognome, Nome, Cellulare1, Lock_IDUsers, IDUsersCreate, DataCreate) VALUES ('Verdi', 'Anna', '333 1234567', 0, 1, '2020-01-01 00:00:00')")
         Accedi(sUserNameAdmin)
         Dim oPrincipale As MDIPrincipale = ApriPrincipale()
         oPrincipale.RibbonButton_StrumentiDatabase_ImportazioneDB.PerformClick()
@@ -74,7 +77,8 @@ Public Class TestImportazione
         Assert.NotNull(iRicovero)
         Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente_Richiesta WHERE IDRicovero = ? AND IDCartella = ? AND IDPaziente = ? AND IDTipoRichiesta = 3 " &
                                 "AND NumeroCopie = 2 AND Bolla_Numero = 'B77' AND Spedita = 1 AND Delega = 0", iRicovero, iCartella, iRossi))
-        Assert.Equal(0L, Esegui("SELECT COUNT(*) FROM Paziente WHERE Cellulare1 <> ''"))
+        Assert.Equal(1L, Esegui("SELECT COUNT(*) FROM Paziente WHERE Cognome = '' AND Nome = 'Luca'"))
+        Assert.Equal("333 1234567", Esegui("SELECT group_concat(Cellulare1) FROM Paziente WHERE Cellulare1 <> ''"))
     End Sub
 
 End Class

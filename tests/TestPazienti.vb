@@ -38,9 +38,12 @@ Public Class TestPazienti
 
     <Fact>
     Public Sub PazienteSenzaNomeEDataRifiutato()
+        Dim bAperta As Boolean
         oFinestre.Quando(Of FrmPaziente)(Sub(f)
                                              f.editCognome.Text = "Verdi"
                                              f.RibbonButton_HomeAzione_Registra.PerformClick()
+                                             f.Close()
+                                             bAperta = f.Visible
                                              oFinestre.Risposta = DialogResult.No
                                              f.Close()
                                          End Sub)
@@ -51,6 +54,9 @@ Public Class TestPazienti
         Assert.Equal("Errori riscontrati nella scheda:" & vbCrLf & vbCrLf & "- Il Nome è un campo necessario;" & vbCrLf &
                      "- La data di nascita è un campo necessario;" & vbCrLf, oFinestre.Messaggi(0))
         Assert.Equal("Scheda non registrata. Registro i dati modificati?", oFinestre.Messaggi(1))
+        ' Yes to saving invalid data keeps the record open; No then closes it.
+        Assert.True(bAperta)
+        Assert.Equal(4, oFinestre.Messaggi.Count)
         oElenco.Close()
     End Sub
 
@@ -136,6 +142,9 @@ Public Class TestPazienti
                                          End Sub)
         Dim oElenco As FrmPaziente_Elenco = ApriElenco()
         Filtra(oElenco.dgr, "Cognome", "ros")
+        Assert.Equal("Totale Pazienti 2", oElenco.dgr.Caption)
+        ' A date still being typed adds nothing to the filter.
+        Filtra(oElenco.dgr, "Nato/a il", ">=01/01")
         Assert.Equal("Totale Pazienti 2", oElenco.dgr.Caption)
         Filtra(oElenco.dgr, "Nato/a il", ">=" & #1/1/1960#.ToShortDateString())
         Assert.Equal("Totale Pazienti 1", oElenco.dgr.Caption)
