@@ -1,4 +1,0 @@
-Partial Public Class FrmPaziente
-    Inherits C1.Win.C1Ribbon.C1RibbonForm
-
-End Class
