@@ -601,7 +601,7 @@ Partial Public Class FrmPaziente
         dgrRichieste.Columns("DataUM").Value = Now()
     End Sub
 
-    Private Sub dgrdgrRichieste_BeforeColEdit(ByVal sender As Object, ByVal e As BeforeColEditEventArgs) Handles dgrRichieste.BeforeColEdit
+    Private Sub dgrRichieste_BeforeColEdit(ByVal sender As Object, ByVal e As BeforeColEditEventArgs) Handles dgrRichieste.BeforeColEdit
         Dim sNomeColonna As String
         '
         ' Non permettiamo la modifica della colonna ID della Richieste
