@@ -441,7 +441,7 @@ Public Class FrmPersonale
     ''' </summary>
     Private Function Autorizzazione_BIT() As Integer
         Autorizzazione_BIT = 0
-        If Me.chkAutorizzazioneProtocollo_Nuovo.Checked Then Autorizzazione_BIT += 1
+        If Me.chkAutorizzazioneProtocollo_Nuovo.Checked Then Autorizzazione_BIT += Autorizzazione_Azione.Nuovo
         If Me.chkAutorizzazioneProtocollo_Modifica.Checked Then Autorizzazione_BIT += Autorizzazione_Azione.Modifica
         If Me.chkAutorizzazioneProtocollo_Cancella.Checked Then Autorizzazione_BIT += Autorizzazione_Azione.Cancellazione
         If Me.chkAutorizzazioneProtocollo_Stampa.Checked Then Autorizzazione_BIT += Autorizzazione_Azione.Stampa

@@ -310,7 +310,7 @@ Public Class MDIPrincipale
 
         'Abilito o meno alcune funzionalità del programma sulla base dell'utente connesso
         'menu Amministratorre abilitato?
-        bAmministratore = ((iUser_Ruolo And 31) = 31)
+        bAmministratore = ((iUser_Ruolo And Personale_RuoloOrganoDirettivo.Amministratore) = Personale_RuoloOrganoDirettivo.Amministratore)
 
         ' This must run after bAmministratore is recomputed, or the Database group keeps the
         ' previous user's visibility.

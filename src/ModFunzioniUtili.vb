@@ -797,9 +797,9 @@ Module ModFunzioniUtili
                         ' itself is never issued, because it is incremented below. The first
                         ' number returned is therefore the start value plus one. Example: year
                         ' 2030 and start "5" seed "2030000005" and return "2030000006".
-                        sValore = iAnno.ToString & sInizioValore.PadLeft(6, "0")
+                        sValore = iAnno.ToString & sInizioValore.PadLeft(CONTATORE_PROGRESSIVO_LUNG, "0")
                     Else
-                        sValore = sAnnoValore & sInizioValore.PadLeft(6, "0")
+                        sValore = sAnnoValore & sInizioValore.PadLeft(CONTATORE_PROGRESSIVO_LUNG, "0")
                     End If
                 Else
                     ' Without the year format the value is a plain ten-digit number. CInt below
@@ -819,12 +819,12 @@ Module ModFunzioniUtili
                     ' from it, numbering restarts at 000001 whatever sInizioValore says.
                     GeneraContatore = CStr(Now.Year)
                     ' Verifico se l'anno del contatore e' quello corrente
-                    If sValore.Substring(0, 4) = GeneraContatore Then
+                    If sValore.Substring(0, CONTATORE_ANNO_LUNG) = GeneraContatore Then
                         ' The stored value must hold at least 10 characters: four for the year,
                         ' then six for the number. Example: stored "2030000041" in year 2030 gives
                         ' "2030000042". At 999999 the number becomes "1000000", so the result
                         ' grows to 11 characters.
-                        GeneraContatore = GeneraContatore & CStr(CInt(sValore.Substring(4, 6)) + 1).PadLeft(6, "0")
+                        GeneraContatore = GeneraContatore & CStr(CInt(sValore.Substring(CONTATORE_ANNO_LUNG, CONTATORE_PROGRESSIVO_LUNG)) + 1).PadLeft(CONTATORE_PROGRESSIVO_LUNG, "0")
                     Else
                         ' Nuovo numerario
                         GeneraContatore = GeneraContatore & "000001"
@@ -835,7 +835,7 @@ Module ModFunzioniUtili
                     ' With an explicit year the stored year is not compared. Only its six-digit
                     ' part is incremented, and the given year is put in front, so changing the
                     ' year does not restart the count.
-                    GeneraContatore = GeneraContatore & CStr(CInt(sValore.Substring(4, 6)) + 1).PadLeft(6, "0")
+                    GeneraContatore = GeneraContatore & CStr(CInt(sValore.Substring(CONTATORE_ANNO_LUNG, CONTATORE_PROGRESSIVO_LUNG)) + 1).PadLeft(CONTATORE_PROGRESSIVO_LUNG, "0")
                 End If
             Else
                 ' non è impostato il formato

@@ -127,8 +127,8 @@ Public Class Users
             sUser_PasswordDispositiva = sPasswordSuperAdmin
             xUser_PasswordDispositiva_UC = Now
             sUser_PasswordSalt = ""
-            iUser_Ruolo = 31
-            iUser_Autorizzazione = 15
+            iUser_Ruolo = Personale_RuoloOrganoDirettivo.Amministratore
+            iUser_Autorizzazione = Autorizzazione_Azione.Amministratore
 
         ElseIf sUserName = sUserNameAdmin Then
 
@@ -138,8 +138,8 @@ Public Class Users
             sUser_PasswordDispositiva = sPasswordAdmin
             xUser_PasswordDispositiva_UC = Now
             sUser_PasswordSalt = ""
-            iUser_Ruolo = 31
-            iUser_Autorizzazione = 15
+            iUser_Ruolo = Personale_RuoloOrganoDirettivo.Amministratore
+            iUser_Autorizzazione = Autorizzazione_Azione.Amministratore
 
         Else
 
