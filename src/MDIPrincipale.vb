@@ -85,12 +85,21 @@ Public Class MDIPrincipale
 
     End Sub
 
-    Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_Primariati_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Primariati.Click
-
+    ''' <summary>
+    ''' The code tables live in dtComuni, which the Load handler creates only when the archive opens;
+    ''' without it the user is told and False is returned.
+    ''' </summary>
+    Private Function ArchivioDisponibile() As Boolean
         If dtComuni Is Nothing Then
             MessageBox.Show("Archivio non disponibile.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
+            Return False
         End If
+        Return True
+    End Function
+
+    Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_Primariati_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Primariati.Click
+
+        If Not ArchivioDisponibile() Then Exit Sub
         Dim oDsLTPrimariato As New dsLTPrimariato
         Dim oFrm As New FrmLookUpTable
 
@@ -115,10 +124,7 @@ Public Class MDIPrincipale
 
     Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_Regimi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_Regimi.Click
 
-        If dtComuni Is Nothing Then
-            MessageBox.Show("Archivio non disponibile.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
-        End If
+        If Not ArchivioDisponibile() Then Exit Sub
         Dim oDsLTRegime As New dsLTRegime
         Dim oFrm As New FrmLookUpTable
 
@@ -140,10 +146,7 @@ Public Class MDIPrincipale
 
     Private Sub RibbonButton_ArchivioAltro_Riferimenti_LookUpTable_TipoRichieste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton_ArchivioAltro_Riferimenti_LookupTable_TipoRichieste.Click
 
-        If dtComuni Is Nothing Then
-            MessageBox.Show("Archivio non disponibile.", "Attenzione", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
-        End If
+        If Not ArchivioDisponibile() Then Exit Sub
         Dim oDsLTTipoRichiesta As New dsLTTipoRichiesta
         Dim oFrm As New FrmLookUpTable
 
