@@ -266,7 +266,6 @@ Module ModSQL_DML
                 ' is logged and the call returns False.
                 dr.Read()
                 DataRowView_Load(dr, oDataRowView)
-                dr.Close()
             End Using
 
             Return True
