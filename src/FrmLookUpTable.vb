@@ -74,9 +74,11 @@ Public Class FrmLookUpTable
         RibbonButton_HomeSpostamento_Avanti.Enabled = (sModalitaForm = "Visione")
     End Sub
     Private Sub AbilitaControlli()
-        ' Fields are editable only in Nuovo or Modifica.
+        ' Fields are editable only in Nuovo or Modifica; the grid, like the move buttons, only
+        ' takes clicks in Visione, since a click there reloads the fields.
         editCodice.Enabled = (sModalitaForm = "Nuovo") Or (sModalitaForm = "Modifica")
         editDescrizione.Enabled = (sModalitaForm = "Nuovo") Or (sModalitaForm = "Modifica")
+        dgr.Enabled = (sModalitaForm = "Visione")
     End Sub
 #End Region
 #Region " Aggiorna Controlli "

@@ -85,8 +85,12 @@ Public Module Ambiente
         Return oFrm
     End Function
 
-    ''' <summary>The user's click on a grid cell (in the current column by default); a changed row is committed.</summary>
+    ''' <summary>
+    ''' The user's click on a grid cell (in the current column by default); a changed row is committed.
+    ''' A disabled grid, like any disabled window, takes no click.
+    ''' </summary>
     Public Sub Clic(ByVal g As DataGridView, ByVal iRiga As Integer, Optional ByVal sColonna As String = Nothing)
+        If Not g.Enabled Then Return
         Dim iColonna As Integer = If(sColonna Is Nothing, g.CurrentCell.ColumnIndex, g.Columns(sColonna).Index)
         g.CurrentCell = g.Rows(iRiga).Cells(iColonna)
     End Sub

@@ -16,6 +16,8 @@ Public Class TestTabelleCodici
                                                 Next
                                                 f.RibbonButton_HomeAzione_Modifica.PerformClick()
                                                 f.editDescrizione.Text = "Chirurgia"
+                                                ' A click on the other row while editing leaves the edit as it is.
+                                                Clic(f.dgr, 1)
                                                 f.RibbonButton_HomeAzione_Registra.PerformClick()
                                                 Esegui("INSERT INTO Paziente_Ricovero (IDPrimariato, IDRegime) SELECT ID, 1 FROM LTPrimariato WHERE Codice = 'CHI'")
                                                 f.RibbonButton_HomeAzione_Cancella.PerformClick()
